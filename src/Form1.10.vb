@@ -9,22 +9,6 @@ Partial Public Class Form1
 
 #Region " 領域"
     'ch_Teki1_1_ 敵1_MT1_チャレンジ〔チビ〕 1
-    Public ch_Teki1_1_Px(), ch_Teki1_1_Py(), ch_Teki1_1_Dx(), _
-         ch_Teki1_1_Dy(), ch_Teki1_1_BonBon(), _
-         ch_Teki1_1_BonBon_Cnt(), ch_Teki1_1_Active() As Integer
-    ''' <summary>
-    ''' These arrays share the slot index with the ones above, so each must be sized to cover every
-    ''' slot number passed to PutTeki1_1p.
-    ''' </summary>
-    Public ch_Teki1_1_Mrt1_1(), ch_Teki1_1_Mr1_1(), ch_Teki1_1_Drt1_1(), _
-     ch_Teki1_1_Dr1_1(), ch_Teki1_1_Rt1_1(), ch_Teki1_1_Rot1_1(), _
-     ch_Teki1_1_Rt1_2(), ch_Teki1_1_Rot1_2(), ch_Teki1_1_Rt1_3(), ch_Teki1_1_Rot1_3(), _
-     ch_Teki1_1_Rt1_4(), ch_Teki1_1_Rt1_5(), ch_Teki1_1_Rt1_6(), _
-     ch_Teki1_1_Rt1_7(), ch_Teki1_1_Rt1_8(), _
-     ch_Teki1_1_Sxyt1_1(), ch_Teki1_1_Sx1_1(), ch_Teki1_1_Sx1_2(), ch_Teki1_1_Sy1_1(), ch_Teki1_1_Sy1_2() _
-     , ch_Teki1_1_BkfCt1_1(), ch_Teki1_1_BkfCnt1_1() _
-     , ch_Teki1_1_Acnt1_1(), ch_Teki1_1_Acn1_1() _
-     , ch_Teki1_1_Mem_Set(), ch_Teki1_1_Mem_Cnt() As Integer
 #End Region
 
 

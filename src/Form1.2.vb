@@ -43,6 +43,10 @@ Partial Public Class Form1
     ''' </summary>
     Dim B270 As Integer = 550
     Dim B480 As Integer = 720
+    Dim BUF_PicW As Integer = B270
+    Dim BUF_PicH As Integer = B480
+    Dim PicChr_Teki1_W As Integer = 10
+    Dim PicChr_Teki1_H As Integer = 10
     Dim HG750_2 As Integer
     Dim B270_2 As Integer
     Dim B480_2 As Integer

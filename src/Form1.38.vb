@@ -101,13 +101,13 @@ Partial Public Class Form1
                                     ' since each takes a new Graphics.
                                     g.Transform = MatrixTemp
 
-                                    g.DrawImage(picJ_L_1_1.Image, sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 10, sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25, 20, 50)
+                                    g.DrawImage(picJ_L_1_1.Image, CSng(sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 10), CSng(sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25), 20, 50)
 
                                     If (bl_Ray2_ww1_stf(敵, レイカウント) = 1) Then
                                         ' Before rotation the flash spans x - 12 to x + 12 and y +
                                         ' 3 to y + 35, so it sits over the far half of the beam
                                         ' and turns with it.
-                                        g.DrawImage(Me.picMyshot1ygmb.Image, sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 12, sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25 + 40 - 12, 12 * 2, 16 * 2)
+                                        g.DrawImage(Me.picMyshot1ygmb.Image, CSng(sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 12), CSng(sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25 + 40 - 12), 12 * 2, 16 * 2)
                                         ' Setting 2 keeps the flash from drawing again while the
                                         ' flag stays at 2, so it appears for a single frame.
                                         bl_Ray2_ww1_stf(敵, レイカウント) = 2
@@ -121,10 +121,10 @@ Partial Public Class Form1
                                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                     g.Transform = MatrixTemp
 
-                                    g.DrawImage(picJ_L_1_2.Image, sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 10, sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25, 20, 50)
+                                    g.DrawImage(picJ_L_1_2.Image, CSng(sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 10), CSng(sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25), 20, 50)
 
                                     If (bl_Ray2_ww1_stf(敵, レイカウント) = 1) Then
-                                        g.DrawImage(Me.picMyshot1yg.Image, sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 12, sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25 + 40 - 12, 12 * 2, 16 * 2)
+                                        g.DrawImage(Me.picMyshot1yg.Image, CSng(sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 12), CSng(sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25 + 40 - 12), 12 * 2, 16 * 2)
 
 
                                         bl_Ray2_ww1_stf(敵, レイカウント) = 2
@@ -139,10 +139,10 @@ Partial Public Class Form1
                                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                     g.Transform = MatrixTemp
 
-                                    g.DrawImage(picJ_L_1_3.Image, sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 10, sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25, 20, 50)
+                                    g.DrawImage(picJ_L_1_3.Image, CSng(sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 10), CSng(sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25), 20, 50)
 
                                     If (bl_Ray2_ww1_stf(敵, レイカウント) = 1) Then
-                                        g.DrawImage(Me.picMyshot1ygy.Image, sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 12, sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25 + 40 - 12, 12 * 2, 16 * 2)
+                                        g.DrawImage(Me.picMyshot1ygy.Image, CSng(sp_bl_1y_Ray2_ww1_x(敵, レイカウント) - 12), CSng(sp_bl_1y_Ray2_ww1_y(敵, レイカウント) - 25 + 40 - 12), 12 * 2, 16 * 2)
 
 
                                         bl_Ray2_ww1_stf(敵, レイカウント) = 2

@@ -473,7 +473,7 @@ Partial Public Class Form1
                 ' Example: a count of 5 gives 270 + 90 = 360 degrees, putting the tip at (120,
                 ' 80), pointing right. The length 50 equals the inner ring's radius, so the tip
                 ' touches that ring.
-                Graphics.FromImage(CanvasWork).DrawLine(P_Jiki, 70, 80, 70 + 50 * Math.Cos((180 + 90) * Math.PI / 180 + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180), 80 + 50 * Math.Sin((180 + 90) * Math.PI / 180 + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180))
+                Graphics.FromImage(CanvasWork).DrawLine(P_Jiki, 70, 80, CSng(70 + 50 * Math.Cos((180 + 90) * Math.PI / 180 + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)), CSng(80 + 50 * Math.Sin((180 + 90) * Math.PI / 180 + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)))
                 Dim Family As Font = New Font("Geneva", 12, FontStyle.Bold)
                 Dim Brsh As SolidBrush = New SolidBrush(Color.Cyan)
                 Dim dp As Point = New Point(130, 50)
@@ -486,7 +486,7 @@ Partial Public Class Form1
                 ' The cyan bar loses 1.5 px per count from the right end of the 120 px track,
                 ' which runs from 130 to 250. Example: a count of 20 ends it at 220, leaving 90
                 ' px. At 80 the bar has zero length, and above 80 its end lies left of its start.
-                Graphics.FromImage(CanvasWork).DrawLine(P2, 130, 80, 250 - 1.5 * ch_Jiki1_1_BonBon_Cnt, 80)
+                Graphics.FromImage(CanvasWork).DrawLine(P2, 130, 80, CSng(250 - 1.5 * ch_Jiki1_1_BonBon_Cnt), 80)
 
                 'Jiki Bullet
                 If ch_Jiki1_1_Py + 60 <= B480 - 70 Then
@@ -743,7 +743,7 @@ Partial Public Class Form1
                 ' m_GameTime - 4051, the size is 3.6t by 8t and the corner sits 1.8t and 4t back
                 ' from that center. At t = 100 this gives 360 by 800 at (-6, 40), the rectangle
                 ' held from frame 4151.
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, 180 - 6 - (1.8) * (m_GameTime - 4051), 360 - 4 * (m_GameTime - 4051) + 80, (360 / 100) * (m_GameTime - 4051), (800 / 100) * (m_GameTime - 4051))
+                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, CSng(180 - 6 - (1.8) * (m_GameTime - 4051)), 360 - 4 * (m_GameTime - 4051) + 80, CSng((360 / 100) * (m_GameTime - 4051)), CSng((800 / 100) * (m_GameTime - 4051)))
             End If
 
             If 4151 <= m_GameTime And m_GameTime <= 4350 Then
@@ -753,7 +753,7 @@ Partial Public Class Form1
             If 4351 <= m_GameTime And m_GameTime <= 4450 Then
                 ' The reverse of the grow, closing back to zero size at (174, 440). The last drawn
                 ' frame, 4450, is t = 99, which gives 3.6 by 8.
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, -6 + (1.8) * (m_GameTime - 4351), 40 + 4 * (m_GameTime - 4351), 360 - (360 / 100) * (m_GameTime - 4351), 800 - (800 / 100) * (m_GameTime - 4351))
+                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, CSng(-6 + (1.8) * (m_GameTime - 4351)), 40 + 4 * (m_GameTime - 4351), CSng(360 - (360 / 100) * (m_GameTime - 4351)), CSng(800 - (800 / 100) * (m_GameTime - 4351)))
             End If
 
             If 4451 <= m_GameTime And m_GameTime <= 4500 Then
@@ -769,7 +769,7 @@ Partial Public Class Form1
                 ' Centered on (B270/2, B480/2): the corner moves back 2.75 and 3.6 per frame while
                 ' the size grows 5.5 by 7.2. At frame 4250 (t = 99) it is 544.5 by 712.8. From
                 ' 4251 it fills 0, 0, B270, B480.
-                Graphics.FromImage(CanvasWork).DrawImage(picBack0_0_0_Txt0_0_0.Image, (B270 / 2) - (275 / 100) * (m_GameTime - 4151), (B480 / 2) - (360 / 100) * (m_GameTime - 4151), (550 / 100) * (m_GameTime - 4151), (720 / 100) * (m_GameTime - 4151))
+                Graphics.FromImage(CanvasWork).DrawImage(picBack0_0_0_Txt0_0_0.Image, CSng((B270 / 2) - (275 / 100) * (m_GameTime - 4151)), CSng((B480 / 2) - (360 / 100) * (m_GameTime - 4151)), CSng((550 / 100) * (m_GameTime - 4151)), CSng((720 / 100) * (m_GameTime - 4151)))
             End If
 
             If 4251 <= m_GameTime And m_GameTime <= 4400 Then
@@ -779,7 +779,7 @@ Partial Public Class Form1
             If 4401 <= m_GameTime And m_GameTime <= 4500 Then
                 ' Shrinks by 5.5 by 7.2 per frame from the full B270 by B480, while the corner
                 ' moves in by half of that, drawing it toward the center.
-                Graphics.FromImage(CanvasWork).DrawImage(picBack0_0_0_Txt0_0_0.Image, 0 + (275 / 100) * (m_GameTime - 4401), 0 + (360 / 100) * (m_GameTime - 4401), B270 - (550 / 100) * (m_GameTime - 4401), B480 - (720 / 100) * (m_GameTime - 4401))
+                Graphics.FromImage(CanvasWork).DrawImage(picBack0_0_0_Txt0_0_0.Image, CSng(0 + (275 / 100) * (m_GameTime - 4401)), CSng(0 + (360 / 100) * (m_GameTime - 4401)), CSng(B270 - (550 / 100) * (m_GameTime - 4401)), CSng(B480 - (720 / 100) * (m_GameTime - 4401)))
             End If
         End If
 
@@ -791,21 +791,21 @@ Partial Public Class Form1
                 If 4501 <= m_GameTime And m_GameTime <= 4520 Then
                     ' Grows 27.5 by 36 per frame about (275, 360). At frame 4520 (t = 19) it is
                     ' 522.5 by 684, and from 4521 it fills 0, 0, B270, B480.
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_1.Image, (275) - (550 / 20) * (m_GameTime - 4501) / 2, (360) - (720 / 20) * (m_GameTime - 4501) / 2, (550 / 20) * (m_GameTime - 4501), (720 / 20) * (m_GameTime - 4501))
+                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_1.Image, CSng((275) - (550 / 20) * (m_GameTime - 4501) / 2), CSng((360) - (720 / 20) * (m_GameTime - 4501) / 2), CSng((550 / 20) * (m_GameTime - 4501)), CSng((720 / 20) * (m_GameTime - 4501)))
                 End If
                 If 4521 <= m_GameTime And m_GameTime <= 4580 Then
                     Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_1.Image, 0, 0, B270, B480)
                 End If
                 If 4581 <= m_GameTime And m_GameTime <= 4600 Then
                     ' Shrinks by 27.5 by 36 per frame while the corner moves in by half of that.
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_1.Image, 0 + (550 / 20) * (m_GameTime - 4581) / 2, 0 + (720 / 20) * (m_GameTime - 4581) / 2, B270 - (550 / 20) * (m_GameTime - 4581), B480 - (720 / 20) * (m_GameTime - 4581))
+                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_1.Image, CSng(0 + (550 / 20) * (m_GameTime - 4581) / 2), CSng(0 + (720 / 20) * (m_GameTime - 4581) / 2), CSng(B270 - (550 / 20) * (m_GameTime - 4581)), CSng(B480 - (720 / 20) * (m_GameTime - 4581)))
                 End If
             End If
 
             If 4601 <= m_GameTime And m_GameTime <= 4700 Then
                 If 4601 <= m_GameTime And m_GameTime <= 4620 Then
                     ' Same 20-60-20 frame pattern as picCd_Im_0_1, one slot later.
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_2.Image, (275) - (550 / 20) * (m_GameTime - 4601) / 2, (360) - (720 / 20) * (m_GameTime - 4601) / 2, (550 / 20) * (m_GameTime - 4601), (720 / 20) * (m_GameTime - 4601))
+                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_2.Image, CSng((275) - (550 / 20) * (m_GameTime - 4601) / 2), CSng((360) - (720 / 20) * (m_GameTime - 4601) / 2), CSng((550 / 20) * (m_GameTime - 4601)), CSng((720 / 20) * (m_GameTime - 4601)))
                 End If
 
                 If 4621 <= m_GameTime And m_GameTime <= 4680 Then
@@ -813,7 +813,7 @@ Partial Public Class Form1
                 End If
 
                 If 4681 <= m_GameTime And m_GameTime <= 4700 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_2.Image, 0 + (550 / 20) * (m_GameTime - 4681) / 2, 0 + (720 / 20) * (m_GameTime - 4681) / 2, B270 - (550 / 20) * (m_GameTime - 4681), B480 - (720 / 20) * (m_GameTime - 4681))
+                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_2.Image, CSng(0 + (550 / 20) * (m_GameTime - 4681) / 2), CSng(0 + (720 / 20) * (m_GameTime - 4681) / 2), CSng(B270 - (550 / 20) * (m_GameTime - 4681)), CSng(B480 - (720 / 20) * (m_GameTime - 4681)))
                 End If
 
             End If
@@ -1053,7 +1053,7 @@ Partial Public Class Form1
                 ' The layer image appears a second time, growing at the same rates but about (275,
                 ' 489). It reaches 360 by 800 at (95, 89), which is 275 - 180 and 489 - 400, the
                 ' hold rectangle.
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, 275 - (1.8) * (m_GameTime - 5001), 409 - 4 * (m_GameTime - 5001) + 80, (360 / 100) * (m_GameTime - 5001), (800 / 100) * (m_GameTime - 5001))
+                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, CSng(275 - (1.8) * (m_GameTime - 5001)), 409 - 4 * (m_GameTime - 5001) + 80, CSng((360 / 100) * (m_GameTime - 5001)), CSng((800 / 100) * (m_GameTime - 5001)))
             End If
             If 5101 <= m_GameTime And m_GameTime <= 5500 Then
                 Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, 95, 89, 360, 800)
@@ -1061,7 +1061,7 @@ Partial Public Class Form1
             If 5501 <= m_GameTime And m_GameTime <= 5600 Then
                 ' Back to zero size at (275, 489) over 100 frames. The last drawn frame, 5600, is
                 ' 3.6 by 8.
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, 95 + (1.8) * (m_GameTime - 5501), 89 + 4 * (m_GameTime - 5501), 360 - (360 / 100) * (m_GameTime - 5501), 800 - (800 / 100) * (m_GameTime - 5501))
+                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, CSng(95 + (1.8) * (m_GameTime - 5501)), 89 + 4 * (m_GameTime - 5501), CSng(360 - (360 / 100) * (m_GameTime - 5501)), CSng(800 - (800 / 100) * (m_GameTime - 5501)))
             End If
             If 5601 <= m_GameTime And m_GameTime <= 5900 Then
                 Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, 275, 489, 0, 0)
@@ -1123,15 +1123,15 @@ Partial Public Class Form1
                 ' With t = m_GameTime - 5900, the size is 28t by 4t and the corner sits 14t and 2t
                 ' back from (275, 100). At t = 10 that would be 280 by 40 at (135, 80), the hold
                 ' rectangle.
-                Graphics.FromImage(CanvasWork).DrawImage(picScore1_1.Image, 275 - (280 / 20) * (m_GameTime - (211 + Brs_qq)), (1) * (100 - (400 / 200) * (m_GameTime - (211 + Brs_qq))), (28 / 1) * (m_GameTime - (211 + Brs_qq)), (4 / 1) * (m_GameTime - (211 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picScore1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (211 + Brs_qq))), CSng((1) * (100 - (400 / 200) * (m_GameTime - (211 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (211 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (211 + Brs_qq))))
             End If
             If 221 + Brs_qq <= m_GameTime And m_GameTime <= 1120 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picScore1_1.Image, 135, 80, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picScore1_1.Image, 135, 80, 280, CSng((4 / 1) * (10)))
             End If
             If 1121 + Brs_qq <= m_GameTime And m_GameTime <= 1130 + Brs_qq Then
                 ' Shrinks 28 by 4 per frame while the corner moves in by half of that. The last
                 ' drawn frame, 6819, is 28 by 4.
-                Graphics.FromImage(CanvasWork).DrawImage(picScore1_1.Image, 135 + (280 / 20) * (m_GameTime - (1121 + Brs_qq)), 80 + (400 / 200) * (m_GameTime - (1121 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1121 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1121 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picScore1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1121 + Brs_qq))), CSng(80 + (400 / 200) * (m_GameTime - (1121 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1121 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1121 + Brs_qq))))
             End If
 
             Dim Family As Font = New Font("Geneva", 8, FontStyle.Bold)
@@ -1155,13 +1155,13 @@ Partial Public Class Form1
             ' Brs_qq. So rows appear top to bottom 20 frames apart and leave bottom to top 10
             ' frames apart.
             If 231 + Brs_qq <= m_GameTime And m_GameTime <= 240 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (231 + Brs_qq)), (1) * (150 - (400 / 200) * (m_GameTime - (231 + Brs_qq))), (28 / 1) * (m_GameTime - (231 + Brs_qq)), (4 / 1) * (m_GameTime - (231 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (231 + Brs_qq))), CSng((1) * (150 - (400 / 200) * (m_GameTime - (231 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (231 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (231 + Brs_qq))))
             End If
             If 241 + Brs_qq <= m_GameTime And m_GameTime <= 1110 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 130, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 130, 280, CSng((4 / 1) * (10)))
             End If
             If 1111 + Brs_qq <= m_GameTime And m_GameTime <= 1120 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1111 + Brs_qq)), 130 + (400 / 200) * (m_GameTime - (1111 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1111 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1111 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1111 + Brs_qq))), CSng(130 + (400 / 200) * (m_GameTime - (1111 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1111 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1111 + Brs_qq))))
             End If
             ' The text frame range equals its row's hold range, so the text never sits on a
             ' growing or shrinking row.
@@ -1173,118 +1173,118 @@ Partial Public Class Form1
             End If
 
             If 251 + Brs_qq <= m_GameTime And m_GameTime <= 260 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (251 + Brs_qq)), (1) * (ch_Teki1_1_Mem_MAX - (400 / 200) * (m_GameTime - (251 + Brs_qq))), (28 / 1) * (m_GameTime - (251 + Brs_qq)), (4 / 1) * (m_GameTime - (251 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (251 + Brs_qq))), CSng((1) * (ch_Teki1_1_Mem_MAX - (400 / 200) * (m_GameTime - (251 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (251 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (251 + Brs_qq))))
             End If
             If 261 + Brs_qq <= m_GameTime And m_GameTime <= 1100 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 180, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 180, 280, CSng((4 / 1) * (10)))
             End If
             If 1101 + Brs_qq <= m_GameTime And m_GameTime <= 1110 + Brs_qq Then
 
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1101 + Brs_qq)), 180 + (400 / 200) * (m_GameTime - (1101 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1101 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1101 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1101 + Brs_qq))), CSng(180 + (400 / 200) * (m_GameTime - (1101 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1101 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1101 + Brs_qq))))
             End If
             If 261 + Brs_qq <= m_GameTime And m_GameTime <= 1100 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SC_NO_02 : " + Str(m_Score - 322), Family, Brsh, dp2)
             End If
 
             If 271 + Brs_qq <= m_GameTime And m_GameTime <= 280 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (271 + Brs_qq)), (1) * (250 - (400 / 200) * (m_GameTime - (271 + Brs_qq))), (28 / 1) * (m_GameTime - (271 + Brs_qq)), (4 / 1) * (m_GameTime - (271 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (271 + Brs_qq))), CSng((1) * (250 - (400 / 200) * (m_GameTime - (271 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (271 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (271 + Brs_qq))))
             End If
             If 281 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 230, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 230, 280, CSng((4 / 1) * (10)))
             End If
             If 1091 + Brs_qq <= m_GameTime And m_GameTime <= 1100 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1091 + Brs_qq)), 230 + (400 / 200) * (m_GameTime - (1091 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1091 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1091 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1091 + Brs_qq))), CSng(230 + (400 / 200) * (m_GameTime - (1091 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1091 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1091 + Brs_qq))))
             End If
             If 281 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SC_NO_03 : " + Str(m_Score - 322 * 2), Family, Brsh, dp3)
             End If
 
             If 291 + Brs_qq <= m_GameTime And m_GameTime <= 300 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (291 + Brs_qq)), (1) * (300 - (400 / 200) * (m_GameTime - (291 + Brs_qq))), (28 / 1) * (m_GameTime - (291 + Brs_qq)), (4 / 1) * (m_GameTime - (291 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (291 + Brs_qq))), CSng((1) * (300 - (400 / 200) * (m_GameTime - (291 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (291 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (291 + Brs_qq))))
             End If
             If 301 + Brs_qq <= m_GameTime And m_GameTime <= 1080 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 280, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 280, 280, CSng((4 / 1) * (10)))
             End If
             If 1081 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1081 + Brs_qq)), 280 + (400 / 200) * (m_GameTime - (1081 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1081 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1081 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1081 + Brs_qq))), CSng(280 + (400 / 200) * (m_GameTime - (1081 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1081 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1081 + Brs_qq))))
             End If
             If 301 + Brs_qq <= m_GameTime And m_GameTime <= 1080 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SC_NO_04 : " + Str(m_Score - 322 * 3), Family, Brsh, dp4)
             End If
 
             If 311 + Brs_qq <= m_GameTime And m_GameTime <= 320 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (311 + Brs_qq)), (1) * (350 - (400 / 200) * (m_GameTime - (311 + Brs_qq))), (28 / 1) * (m_GameTime - (311 + Brs_qq)), (4 / 1) * (m_GameTime - (311 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (311 + Brs_qq))), CSng((1) * (350 - (400 / 200) * (m_GameTime - (311 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (311 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (311 + Brs_qq))))
             End If
             If 321 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 330, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 330, 280, CSng((4 / 1) * (10)))
             End If
             If 1071 + Brs_qq <= m_GameTime And m_GameTime <= 1080 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1071 + Brs_qq)), 330 + (400 / 200) * (m_GameTime - (1071 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1071 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1071 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1071 + Brs_qq))), CSng(330 + (400 / 200) * (m_GameTime - (1071 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1071 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1071 + Brs_qq))))
             End If
             If 321 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SC_NO_05 : " + Str(m_Score - 322 * 4), Family, Brsh, dp5)
             End If
 
             If 331 + Brs_qq <= m_GameTime And m_GameTime <= 340 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (331 + Brs_qq)), (1) * (400 - (400 / 200) * (m_GameTime - (331 + Brs_qq))), (28 / 1) * (m_GameTime - (331 + Brs_qq)), (4 / 1) * (m_GameTime - (331 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (331 + Brs_qq))), CSng((1) * (400 - (400 / 200) * (m_GameTime - (331 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (331 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (331 + Brs_qq))))
             End If
             If 341 + Brs_qq <= m_GameTime And m_GameTime <= 1060 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 380, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 380, 280, CSng((4 / 1) * (10)))
             End If
             If 1061 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1061 + Brs_qq)), 380 + (400 / 200) * (m_GameTime - (1061 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1061 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1061 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1061 + Brs_qq))), CSng(380 + (400 / 200) * (m_GameTime - (1061 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1061 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1061 + Brs_qq))))
             End If
             If 341 + Brs_qq <= m_GameTime And m_GameTime <= 1060 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SC_NO_06 : " + Str(m_Score - 322 * 5), Family, Brsh, dp6)
             End If
 
             If 351 + Brs_qq <= m_GameTime And m_GameTime <= 360 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (351 + Brs_qq)), (1) * (450 - (400 / 200) * (m_GameTime - (351 + Brs_qq))), (28 / 1) * (m_GameTime - (351 + Brs_qq)), (4 / 1) * (m_GameTime - (351 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (351 + Brs_qq))), CSng((1) * (450 - (400 / 200) * (m_GameTime - (351 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (351 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (351 + Brs_qq))))
             End If
             If 361 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 430, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 430, 280, CSng((4 / 1) * (10)))
             End If
             If 1051 + Brs_qq <= m_GameTime And m_GameTime <= 1060 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1051 + Brs_qq)), 430 + (400 / 200) * (m_GameTime - (1051 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1051 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1051 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1051 + Brs_qq))), CSng(430 + (400 / 200) * (m_GameTime - (1051 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1051 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1051 + Brs_qq))))
             End If
             If 361 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SC_NO_07 : " + Str(m_Score - 322 * 6), Family, Brsh, dp7)
             End If
 
             If 371 + Brs_qq <= m_GameTime And m_GameTime <= 380 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (371 + Brs_qq)), (1) * (500 - (400 / 200) * (m_GameTime - (371 + Brs_qq))), (28 / 1) * (m_GameTime - (371 + Brs_qq)), (4 / 1) * (m_GameTime - (371 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (371 + Brs_qq))), CSng((1) * (500 - (400 / 200) * (m_GameTime - (371 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (371 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (371 + Brs_qq))))
             End If
             If 381 + Brs_qq <= m_GameTime And m_GameTime <= 1040 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 480, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 480, 280, CSng((4 / 1) * (10)))
             End If
             If 1041 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1041 + Brs_qq)), 480 + (400 / 200) * (m_GameTime - (1041 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1041 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1041 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1041 + Brs_qq))), CSng(480 + (400 / 200) * (m_GameTime - (1041 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1041 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1041 + Brs_qq))))
             End If
             If 381 + Brs_qq <= m_GameTime And m_GameTime <= 1040 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SC_NO_08 : " + Str(m_Score - 322 * 7), Family, Brsh, dp8)
             End If
 
             If 391 + Brs_qq <= m_GameTime And m_GameTime <= 400 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (391 + Brs_qq)), (1) * (550 - (400 / 200) * (m_GameTime - (391 + Brs_qq))), (28 / 1) * (m_GameTime - (391 + Brs_qq)), (4 / 1) * (m_GameTime - (391 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (391 + Brs_qq))), CSng((1) * (550 - (400 / 200) * (m_GameTime - (391 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (391 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (391 + Brs_qq))))
             End If
             If 401 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 530, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 530, 280, CSng((4 / 1) * (10)))
             End If
             If 1031 + Brs_qq <= m_GameTime And m_GameTime <= 1040 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1031 + Brs_qq)), 530 + (400 / 200) * (m_GameTime - (1031 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1031 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1031 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1031 + Brs_qq))), CSng(530 + (400 / 200) * (m_GameTime - (1031 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1031 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1031 + Brs_qq))))
             End If
             If 401 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SC_NO_09 : " + Str(m_Score - 322 * 8), Family, Brsh, dp9)
             End If
 
             If 411 + Brs_qq <= m_GameTime And m_GameTime <= 420 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 275 - (280 / 20) * (m_GameTime - (411 + Brs_qq)), (1) * (600 - (400 / 200) * (m_GameTime - (411 + Brs_qq))), (28 / 1) * (m_GameTime - (411 + Brs_qq)), (4 / 1) * (m_GameTime - (411 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (411 + Brs_qq))), CSng((1) * (600 - (400 / 200) * (m_GameTime - (411 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (411 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (411 + Brs_qq))))
             End If
             If 421 + Brs_qq <= m_GameTime And m_GameTime <= 1020 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 580, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 580, 280, CSng((4 / 1) * (10)))
             End If
             If 1021 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135 + (280 / 20) * (m_GameTime - (1021 + Brs_qq)), 580 + (400 / 200) * (m_GameTime - (1021 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1021 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1021 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1021 + Brs_qq))), CSng(580 + (400 / 200) * (m_GameTime - (1021 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1021 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1021 + Brs_qq))))
             End If
             If 421 + Brs_qq <= m_GameTime And m_GameTime <= 1020 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SC_NO_10 : " + Str(m_Score - 322 * 9), Family, Brsh, dp_1)
@@ -1299,13 +1299,13 @@ Partial Public Class Form1
             ' never on screen together.
             Dim Brs_qq As Integer = 1000 * 6 + 900
             If 211 + Brs_qq <= m_GameTime And m_GameTime <= 220 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKiroku1_1.Image, 275 - (280 / 20) * (m_GameTime - (211 + Brs_qq)), (1) * (100 - (400 / 200) * (m_GameTime - (211 + Brs_qq))), (28 / 1) * (m_GameTime - (211 + Brs_qq)), (4 / 1) * (m_GameTime - (211 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKiroku1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (211 + Brs_qq))), CSng((1) * (100 - (400 / 200) * (m_GameTime - (211 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (211 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (211 + Brs_qq))))
             End If
             If 221 + Brs_qq <= m_GameTime And m_GameTime <= 1120 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKiroku1_1.Image, 135, 80, 280, (4 / 1) * (10))
+                Graphics.FromImage(CanvasWork).DrawImage(picKiroku1_1.Image, 135, 80, 280, CSng((4 / 1) * (10)))
             End If
             If 1121 + Brs_qq <= m_GameTime And m_GameTime <= 1130 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKiroku1_1.Image, 135 + (280 / 20) * (m_GameTime - (1121 + Brs_qq)), 80 + (400 / 200) * (m_GameTime - (1121 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1121 + Brs_qq)), (4 / 1) * (10) - (4 / 1) * (m_GameTime - (1121 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKiroku1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1121 + Brs_qq))), CSng(80 + (400 / 200) * (m_GameTime - (1121 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1121 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1121 + Brs_qq))))
             End If
 
             Dim Family As Font = New Font("Geneva", 8, FontStyle.Bold)
@@ -1329,7 +1329,7 @@ Partial Public Class Form1
                 ' Record boxes are 280 by 90. With t = m_GameTime - (231 + Brs_qq), the size is
                 ' 28t by 9t and the corner sits 14t and 4.5t back from (275, 175). At t = 10 this
                 ' is the hold box at (135, 130).
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 275 - (280 / 20) * (m_GameTime - (231 + Brs_qq)), (1) * (175 - (45 / 10) * (m_GameTime - (231 + Brs_qq))), (28 / 1) * (m_GameTime - (231 + Brs_qq)), (9) * (m_GameTime - (231 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (231 + Brs_qq))), CSng((1) * (175 - (45 / 10) * (m_GameTime - (231 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (231 + Brs_qq))), (9) * (m_GameTime - (231 + Brs_qq)))
             End If
             If 241 + Brs_qq <= m_GameTime And m_GameTime <= 1110 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 130, 280, 90)
@@ -1337,7 +1337,7 @@ Partial Public Class Form1
             If 1111 + Brs_qq <= m_GameTime And m_GameTime <= 1120 + Brs_qq Then
                 ' Shrinks 28 by 9 per frame while the corner moves in by half of that, about the
                 ' same center (275, 175).
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135 + (280 / 20) * (m_GameTime - (1111 + Brs_qq)), 130 + (45 / 10) * (m_GameTime - (1111 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1111 + Brs_qq)), (90) - (9) * (m_GameTime - (1111 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1111 + Brs_qq))), CSng(130 + (45 / 10) * (m_GameTime - (1111 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1111 + Brs_qq))), (90) - (9) * (m_GameTime - (1111 + Brs_qq)))
             End If
             If 241 + Brs_qq <= m_GameTime And m_GameTime <= 1110 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("SCORE: ", Family, Brsh, dp1)
@@ -1348,13 +1348,13 @@ Partial Public Class Form1
             End If
 
             If 271 + Brs_qq <= m_GameTime And m_GameTime <= 280 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 275 - (280 / 20) * (m_GameTime - (271 + Brs_qq)), (1) * (275 - (45 / 10) * (m_GameTime - (271 + Brs_qq))), (28 / 1) * (m_GameTime - (271 + Brs_qq)), (9) * (m_GameTime - (271 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (271 + Brs_qq))), CSng((1) * (275 - (45 / 10) * (m_GameTime - (271 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (271 + Brs_qq))), (9) * (m_GameTime - (271 + Brs_qq)))
             End If
             If 281 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 230, 280, 90)
             End If
             If 1091 + Brs_qq <= m_GameTime And m_GameTime <= 1100 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135 + (280 / 20) * (m_GameTime - (1091 + Brs_qq)), 230 + (45 / 10) * (m_GameTime - (1091 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1091 + Brs_qq)), (90) - (9) * (m_GameTime - (1091 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1091 + Brs_qq))), CSng(230 + (45 / 10) * (m_GameTime - (1091 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1091 + Brs_qq))), (90) - (9) * (m_GameTime - (1091 + Brs_qq)))
             End If
             If 281 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("GEKITUI : ", Family, Brsh, dp3)
@@ -1365,13 +1365,13 @@ Partial Public Class Form1
             End If
 
             If 311 + Brs_qq <= m_GameTime And m_GameTime <= 320 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 275 - (280 / 20) * (m_GameTime - (311 + Brs_qq)), (1) * (375 - (45 / 10) * (m_GameTime - (311 + Brs_qq))), (28 / 1) * (m_GameTime - (311 + Brs_qq)), (9) * (m_GameTime - (311 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (311 + Brs_qq))), CSng((1) * (375 - (45 / 10) * (m_GameTime - (311 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (311 + Brs_qq))), (9) * (m_GameTime - (311 + Brs_qq)))
             End If
             If 321 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 330, 280, 90)
             End If
             If 1071 + Brs_qq <= m_GameTime And m_GameTime <= 1080 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135 + (280 / 20) * (m_GameTime - (1071 + Brs_qq)), 330 + (45 / 10) * (m_GameTime - (1071 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1071 + Brs_qq)), (90) - (9) * (m_GameTime - (1071 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1071 + Brs_qq))), CSng(330 + (45 / 10) * (m_GameTime - (1071 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1071 + Brs_qq))), (90) - (9) * (m_GameTime - (1071 + Brs_qq)))
             End If
             If 321 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("ITEM : ", Family, Brsh, dp5)
@@ -1382,13 +1382,13 @@ Partial Public Class Form1
             End If
 
             If 351 + Brs_qq <= m_GameTime And m_GameTime <= 360 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 275 - (280 / 20) * (m_GameTime - (351 + Brs_qq)), (1) * (475 - (45 / 10) * (m_GameTime - (351 + Brs_qq))), (28 / 1) * (m_GameTime - (351 + Brs_qq)), (9) * (m_GameTime - (351 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (351 + Brs_qq))), CSng((1) * (475 - (45 / 10) * (m_GameTime - (351 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (351 + Brs_qq))), (9) * (m_GameTime - (351 + Brs_qq)))
             End If
             If 361 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 430, 280, 90)
             End If
             If 1051 + Brs_qq <= m_GameTime And m_GameTime <= 1060 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135 + (280 / 20) * (m_GameTime - (1051 + Brs_qq)), 430 + (45 / 10) * (m_GameTime - (1051 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1051 + Brs_qq)), (90) - (9) * (m_GameTime - (1051 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1051 + Brs_qq))), CSng(430 + (45 / 10) * (m_GameTime - (1051 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1051 + Brs_qq))), (90) - (9) * (m_GameTime - (1051 + Brs_qq)))
             End If
             If 361 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("GAME TIME : ", Family, Brsh, dp7)
@@ -1401,13 +1401,13 @@ Partial Public Class Form1
             End If
 
             If 391 + Brs_qq <= m_GameTime And m_GameTime <= 400 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 275 - (280 / 20) * (m_GameTime - (391 + Brs_qq)), (1) * (575 - (45 / 10) * (m_GameTime - (391 + Brs_qq))), (28 / 1) * (m_GameTime - (391 + Brs_qq)), (9) * (m_GameTime - (391 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (391 + Brs_qq))), CSng((1) * (575 - (45 / 10) * (m_GameTime - (391 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (391 + Brs_qq))), (9) * (m_GameTime - (391 + Brs_qq)))
             End If
             If 401 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 530, 280, 90)
             End If
             If 1031 + Brs_qq <= m_GameTime And m_GameTime <= 1040 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135 + (280 / 20) * (m_GameTime - (1031 + Brs_qq)), 530 + (45 / 10) * (m_GameTime - (1031 + Brs_qq)), 280 - (280 / 10) * (m_GameTime - (1031 + Brs_qq)), (90) - (9) * (m_GameTime - (1031 + Brs_qq)))
+                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1031 + Brs_qq))), CSng(530 + (45 / 10) * (m_GameTime - (1031 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1031 + Brs_qq))), (90) - (9) * (m_GameTime - (1031 + Brs_qq)))
             End If
             If 401 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
                 Graphics.FromImage(CanvasWork).DrawString("TOTAL : ", Family, Brsh, dp9)

@@ -1,0 +1,44 @@
+' Test helper: makes Form1 as the program's start does and reaches its private members.
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class Game
+    Public ReadOnly F As ShooterVBMt004.Form1
+
+    Public Sub New()
+        F = New ShooterVBMt004.Form1()
+        F.Show()
+    End Sub
+
+    Private Shared Function Member(ByVal name As String) As FieldInfo
+        Return GetType(ShooterVBMt004.Form1).GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+    End Function
+
+    Default Public Property Item(ByVal name As String) As Object
+        Get
+            Return Member(name).GetValue(F)
+        End Get
+        Set(ByVal value As Object)
+            Member(name).SetValue(F, value)
+        End Set
+    End Property
+
+    Public Function Arr(ByVal name As String) As Array
+        Return DirectCast(Member(name).GetValue(F), Array)
+    End Function
+
+    Public Function Invoke(ByVal name As String, ParamArray args() As Object) As Object
+        Return GetType(ShooterVBMt004.Form1).GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(F, args)
+    End Function
+
+    Public Sub Tick(Optional ByVal frames As Integer = 1)
+        For i As Integer = 1 To frames
+            Invoke("Timer1_Tick", F, EventArgs.Empty)
+        Next
+    End Sub
+
+    Public Function Screen() As Bitmap
+        Return DirectCast(F.PicOnScreen1.Image, Bitmap)
+    End Function
+End Class
