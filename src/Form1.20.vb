@@ -156,12 +156,12 @@ Partial Public Class Form1
                 End If
 
                 If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 5 Or m_Back_No = 6 Or m_Back_No = 7 Then
-                    ' Other stages turn 10° per tick. Over the first 10 ticks the heading swings
-                    ' out and back by 50°.
+                    ' Other stages turn 10° per tick. Ticks 1-10 swing the heading out and back by
+                    ' 50°, ticks 11-20 the same the other way.
                     If 1 <= ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) And ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) <= 1 * 5 Then ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) = ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) + (10 / 180) * Math.PI
                     If 6 <= ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) And ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) <= 2 * 5 Then ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) = ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) - (10 / 180) * Math.PI
-                    If 11 <= ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) And ch_Teki1_1_55_V36_TW_Val0_0_1_drt(i) <= 3 * 5 Then ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) = ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) - (10 / 180) * Math.PI
-                    If 16 <= ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) And ch_Teki1_1_55_V36_TW_Val0_0_1_drt(i) <= 4 * 5 Then ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) = ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) + (10 / 180) * Math.PI
+                    If 11 <= ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) And ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) <= 3 * 5 Then ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) = ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) - (10 / 180) * Math.PI
+                    If 16 <= ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) And ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) <= 4 * 5 Then ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) = ch_Teki1_1_55_V36_TW_Val0_0_0_dr(i) + (10 / 180) * Math.PI
                     ' drt is reset once it reaches 21, so the next tick counts from 1 again and
                     ' the swing pattern repeats.
                     If ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) >= 21 Then ch_Teki1_1_55_V36_TW_Val0_0_0_drt(i) = 0

@@ -461,6 +461,8 @@ Partial Public Class Form1
         InitTeki1_1_E55_B_Laser1_6_1()
         InitTeki1_1_E55_B_Laser1_6_2()
         InitTeki1_1_E55_B_Laser1_6_3()
+        InitTeki1_1_E55_B_Laser1_6_4()
+        InitTeki1_1_E55_B_Laser1_6_5()
 
 
         InitItem1_1()

@@ -376,6 +376,7 @@ Partial Public Class Form1
         MoveTeki1_1(44)
         MoveTeki1_1(45)
         MoveTeki1_1(52)
+        MoveTeki1_1(54)
 
         MoveTeki1_1(126)
         MoveTeki1_1(127)
