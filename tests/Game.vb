@@ -4,6 +4,8 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class Game
+    Implements IDisposable
+
     Public ReadOnly F As ShooterVBMt004.Form1
 
     Public Sub New()
@@ -32,13 +34,47 @@ Public Class Game
         Return GetType(ShooterVBMt004.Form1).GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(F, args)
     End Function
 
+    Public ReadOnly Property Time As Integer
+        Get
+            Return CInt(Item("m_GameTime"))
+        End Get
+    End Property
+
     Public Sub Tick(Optional ByVal frames As Integer = 1)
         For i As Integer = 1 To frames
             Invoke("Timer1_Tick", F, EventArgs.Empty)
         Next
     End Sub
 
+    Public Sub TickTo(ByVal t As Integer)
+        Do While Time < t
+            Tick()
+        Loop
+    End Sub
+
+    ' File > Stage 1 starts checked, so the player clicks it twice.
+    Public Sub Stage1()
+        F.Stage1ToolStripMenuItem.PerformClick()
+        F.Stage1ToolStripMenuItem.PerformClick()
+    End Sub
+
+    Public Sub KeyDown(ByVal k As Keys)
+        Invoke("Form1_KeyDown", F, New KeyEventArgs(k))
+    End Sub
+
+    Public Sub KeyUp(ByVal k As Keys)
+        Invoke("Form1_KeyUp", F, New KeyEventArgs(k))
+    End Sub
+
     Public Function Screen() As Bitmap
         Return DirectCast(F.PicOnScreen1.Image, Bitmap)
     End Function
+
+    Public Shared Function ColourOf(ByVal pic As PictureBox) As Color
+        Return DirectCast(pic.Image, Bitmap).GetPixel(0, 0)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        F.Close()
+    End Sub
 End Class
