@@ -74,7 +74,18 @@ Public Class Game
         Return DirectCast(pic.Image, Bitmap).GetPixel(0, 0)
     End Function
 
+    ' Pixels of exactly this colour inside the rectangle of the last frame.
+    Public Function Count(ByVal c As Color, ByVal r As Rectangle) As Integer
+        Dim n As Integer = 0
+        For x As Integer = r.Left To r.Right - 1
+            For y As Integer = r.Top To r.Bottom - 1
+                If Screen().GetPixel(x, y).ToArgb() = c.ToArgb() Then n += 1
+            Next
+        Next
+        Return n
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
-        F.Close()
+        If Not F.IsDisposed Then F.Close()
     End Sub
 End Class
