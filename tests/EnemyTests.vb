@@ -159,4 +159,21 @@ Public Class EnemyTests
             Assert.Equal(0, CInt(g("ch_Jiki1_1_BonBon")))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub BossTwinShotSwingsBackOnItsOwnCount()
+        Using g As New Game()
+            g.F.Stage2ToolStripMenuItem.PerformClick()
+            g.Arr("ch_Teki1_1_55_V36_TW_Val0_0_0_active").SetValue(1, 0)
+            g.Arr("ch_Teki1_1_55_V36_TW_Val0_0_0_x").SetValue(275, 0)
+            g.Arr("ch_Teki1_1_55_V36_TW_Val0_0_0_y").SetValue(300, 0)
+            g.Arr("ch_Teki1_1_55_V36_TW_Val0_0_0_drt").SetValue(10, 0)
+            g.Arr("ch_Teki1_1_55_V36_TW_Val0_0_0_dr").SetValue(1.0, 0)
+            g.Arr("ch_Teki1_1_55_V36_TW_Val0_0_1_drt").SetValue(18, 0)
+            For k As Integer = 1 To 10
+                g.Invoke("MoveTeki1_1_55_V36_TW_Val0_0_0")
+            Next
+            Assert.Equal(1.0, CDbl(g.Arr("ch_Teki1_1_55_V36_TW_Val0_0_0_dr").GetValue(0)), 9)
+        End Using
+    End Sub
 End Class
