@@ -1,6 +1,5 @@
 Namespace My
     Partial Friend Class MyApplication
-        <Global.System.Diagnostics.DebuggerStepThrough()>
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.ShooterVBMt004.Form1
         End Sub
