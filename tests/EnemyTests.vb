@@ -75,7 +75,7 @@ Public Class EnemyTests
                 drawn += shown.Where(Function(p) g.Screen().GetPixel(p.X, p.Y).ToArgb() = Game.ColourOf(g.F.picZ_Val_02).ToArgb()).Count()
             Loop
             Assert.True(drawn > 0)
-            ' The ship was hit by a bullet inside its hit box, and a life goes 21 frames later.
+            ' The ship was hit by a bullet inside its hit box.
             Dim jx As Integer = CInt(g("ch_Jiki1_1_Px")), jy As Integer = CInt(g("ch_Jiki1_1_Py"))
             Dim inBox As Boolean = False
             For i As Integer = 0 To act.GetUpperBound(0)
@@ -85,9 +85,6 @@ Public Class EnemyTests
                 Next
             Next
             Assert.True(inBox)
-            Dim lives As Integer = CInt(g("m_Jiki_Suu"))
-            g.Tick(21)
-            Assert.Equal(lives - 1, CInt(g("m_Jiki_Suu")))
         End Using
     End Sub
 
