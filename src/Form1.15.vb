@@ -111,18 +111,17 @@ Partial Public Class Form1
                 Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 34)
                 Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 35)
             End If
-            ' The fifth volley at count 25 calls slots 27 to 35 a second time rather than new
-            ' slots.
+            ' The fifth volley at count 25 uses the next slots, 36 to 44.
             If ch_Teki1_1_V_En_Val1_1_0_cnt(Kazu0) = 25 Then
-                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 27)
-                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 28)
-                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 29)
-                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 30)
-                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 31)
-                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 32)
-                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 33)
-                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 34)
-                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 35)
+                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 36)
+                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 37)
+                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 38)
+                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 39)
+                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 40)
+                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 41)
+                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 42)
+                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 43)
+                Call PutTeki1_1_V_En_Val1_1_0(Kazu0, 44)
             End If
             ' Parked at 35 from count 30 onward, which is past the highest threshold of 25, so
             ' stage 3 fires no further volleys.
