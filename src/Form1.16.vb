@@ -174,7 +174,7 @@ Partial Public Class Form1
             PutTeki1_1_V36_Val0_0_1(Kazu0, 30)
         End If
 
-        If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+        If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = 32 * 2 Then
             PutTeki1_1_V36_Val0_0_0(Kazu0, 31)
             PutTeki1_1_V36_Val0_0_1(Kazu0, 31)
         End If
@@ -472,7 +472,7 @@ Partial Public Class Form1
             PutTeki1_1_V36_Val0_0_1(Kazu0, 30)
         End If
 
-        If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+        If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = 32 * 2 Then
             PutTeki1_1_V36_Val0_0_1(Kazu0, 31)
         End If
 
