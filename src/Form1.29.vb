@@ -258,12 +258,13 @@ Partial Public Class Form1
 					End If
 					
 					If m_GameTime >= 37 And m_GameTime <= 100 Then
-						' A new Graphics is used here, so the rotation set on V does not apply and
-						' the title fills the canvas unrotated.
-						Graphics.FromImage(CanvasWork).DrawImage(picTitle01.Image, 0, 0, B270, B480)
+						' No rotation is set on V in these ticks, so the title fills the canvas
+						' unrotated.
+						V.DrawImage(picTitle01.Image, 0, 0, B270, B480)
 					End If
 					
 				End If
+				V.Dispose()
 				
 			End If
 			
@@ -289,10 +290,11 @@ Partial Public Class Form1
 					End If
 					
 					If m_GameTime >= 37 And m_GameTime <= 100 Then
-						Graphics.FromImage(CanvasWork).DrawImage(picTitle02.Image, 0, 0, B270, B480)
+						V.DrawImage(picTitle02.Image, 0, 0, B270, B480)
 					End If
 					
 				End If
+				V.Dispose()
 				
 			End If
 			
@@ -319,6 +321,7 @@ Partial Public Class Form1
 						Tensoubi3.RotateAt(10 * (m_GameTime + 400), New Point(275, 360))
 						' The transform is set on this new Graphics, not on the one that drew the
 						' black fill, so the fill is never rotated.
+						V.Dispose()
 						V = Graphics.FromImage(CanvasWork)
 						V.Transform = Tensoubi3
 						V.DrawImage(picTitle00.Image, CInt(275 - 7.65 * (m_GameTime + 400)), CInt(360 - 10 * (m_GameTime + 400)), CInt(15.3 * (m_GameTime + 400)), 20 * (m_GameTime + 400))
@@ -326,7 +329,7 @@ Partial Public Class Form1
 					End If
 					
 					If m_GameTime >= -363 And m_GameTime <= -200 Then
-						Graphics.FromImage(CanvasWork).DrawImage(picTitle00.Image, 0, 0, B270, B480)
+						V.DrawImage(picTitle00.Image, 0, 0, B270, B480)
 					End If
 					
 					If m_GameTime >= -200 And m_GameTime <= -164 Then
@@ -335,6 +338,7 @@ Partial Public Class Form1
 						' The constant is 200, so the offset m_GameTime + 200 runs from 0 at tick
 						' -200 to 36 at tick -164, the same spin as the logo's m_GameTime + 400.
 						Tensoubi3.RotateAt(10 * (m_GameTime + ch_Teki1_1_Mem_MAX), New Point(275, 360))
+						V.Dispose()
 						V = Graphics.FromImage(CanvasWork)
 						V.Transform = Tensoubi3
 						V.DrawImage(picStartText1_0.Image, CInt(275 - 7.65 * (m_GameTime + ch_Teki1_1_Mem_MAX)), CInt(360 - 10 * (m_GameTime + ch_Teki1_1_Mem_MAX)), CInt(15.3 * (m_GameTime + ch_Teki1_1_Mem_MAX)), 20 * (m_GameTime + ch_Teki1_1_Mem_MAX))
@@ -342,17 +346,18 @@ Partial Public Class Form1
 					End If
 					
 					If m_GameTime >= -163 And m_GameTime <= 700 Then
-						Graphics.FromImage(CanvasWork).DrawImage(picStartText1_0.Image, 0, 0, B270, B480)
+						V.DrawImage(picStartText1_0.Image, 0, 0, B270, B480)
 					End If
 					
 					If m_GameTime >= -143 And m_GameTime <= 700 Then
 						' The strip starts 100 px below the canvas bottom at tick -143 and rises 5
 						' px per tick. At tick 700 its top is at B480 + 100 - 4215. It draws over
 						' picStartText1_0, which is drawn first in the same ticks.
-						Graphics.FromImage(CanvasWork).DrawImage(picStartText1_1.Image, B270 - 410, B480 + 100 - 5 * (m_GameTime + 143), 400, 2600)
+						V.DrawImage(picStartText1_1.Image, B270 - 410, B480 + 100 - 5 * (m_GameTime + 143), 400, 2600)
 					End If
 					
 				End If
+				V.Dispose()
 				
 			End If
 			
@@ -411,6 +416,10 @@ Partial Public Class Form1
 				End If
 				
 			End If
+			
+			Font.Dispose()
+			Brush1.Dispose()
+			V.Dispose()
 			
 		End If
 		
