@@ -545,6 +545,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub Kabegami_Change()
 
+        Dim oldImage As System.Drawing.Image = BackgroundImage
+
         If m_Back_No = 0 Or m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Then
             BackgroundImage = System.Drawing.Image.FromFile("images/Kabegami01_01.jpg")
         End If
@@ -559,6 +561,10 @@ Partial Public Class Form1
 
         If m_Back_No = 7 Then
             BackgroundImage = System.Drawing.Image.FromFile("images/Kabegami01_04.jpg")
+        End If
+
+        If oldImage IsNot Nothing AndAlso oldImage IsNot BackgroundImage Then
+            oldImage.Dispose()
         End If
 
 
