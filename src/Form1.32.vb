@@ -36,30 +36,32 @@ Partial Public Class Form1
                     If ch_Jbk1_1_Rt1_1 >= 81 Then
                         ch_Jbk1_1_Rt1_1 = 0
                     End If
-                    '影表示
-                    If m_Jiki_No >= 1 And m_Jiki_No <= 3 Then
-                        '左
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_0_Bkf1_0_0.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jbk1_1_Px - 20 - 50 + 5, ch_Jbk1_1_Py - 20 - 35 + 40), New System.Drawing.Size(60, 25 * ch_Jbk1_1_BkfCn1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(60 * (m_Jiki_No - 1), 0), New System.Drawing.Size(60, 240)), System.Drawing.GraphicsUnit.Pixel)
-                        '右
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_0_Bkf1_0_0.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jbk1_1_Px - 20 + 50 + 5, ch_Jbk1_1_Py - 20 - 35 + 40), New System.Drawing.Size(60, 25 * ch_Jbk1_1_BkfCn1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(60 * (m_Jiki_No - 1), 0), New System.Drawing.Size(60, 240)), System.Drawing.GraphicsUnit.Pixel)
-                    End If
-                    '足場
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_0.Image, ch_Jbk1_1_Px - 20, ch_Jbk1_1_Py - 20, 70, 70)
-                    ' Later draws cover earlier ones, so beams lie under the platforms and the
-                    ' last pieces sit on top.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_0.Image, ch_Jbk1_1_Px - 20 - 50, ch_Jbk1_1_Py - 20 - 35, 70, 70)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_0.Image, ch_Jbk1_1_Px - 20 + 50, ch_Jbk1_1_Py - 20 - 35, 70, 70)
-                    ' At Rt1_2 = 20 and Rt1_3 = 20 these shift 40 pixels inward and 40 up.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_5.Image, ch_Jbk1_1_Px - 23 - 150 + 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 52 - 30 - 2 * ch_Jbk1_1_Rt1_3, 77, 134)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_6.Image, ch_Jbk1_1_Px - 23 + 150 - 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 52 - 30 - 2 * ch_Jbk1_1_Rt1_3, 77, 134)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_4.Image, ch_Jbk1_1_Px - 20 - 90 + 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 80 - 320 + 4 * ch_Jbk1_1_Rt1_3, 70, 191)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_4.Image, ch_Jbk1_1_Px - 20 + 90 - 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 80 - 320 + 4 * ch_Jbk1_1_Rt1_3, 70, 191)
-                    ' This pair moves outward as Rt1_2 grows, unlike the pairs around it.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_3.Image, ch_Jbk1_1_Px - 20 - 60 - 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 55 - 195 + 3 * ch_Jbk1_1_Rt1_3, 70, 140)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_3.Image, ch_Jbk1_1_Px - 20 + 60 + 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 55 - 195 + 3 * ch_Jbk1_1_Rt1_3, 70, 140)
-                    ' These pieces move only sideways.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_1.Image, ch_Jbk1_1_Px - 50 - 120 + 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 55 - 95, 130, 140)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.picJbk1_1_2.Image, ch_Jbk1_1_Px - 50 + 120 - 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 55 - 95, 130, 140)
+                    Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                        '影表示
+                        If m_Jiki_No >= 1 And m_Jiki_No <= 3 Then
+                            '左
+                            g.DrawImage(Me.picJbk1_1_0_Bkf1_0_0.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jbk1_1_Px - 20 - 50 + 5, ch_Jbk1_1_Py - 20 - 35 + 40), New System.Drawing.Size(60, 25 * ch_Jbk1_1_BkfCn1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(60 * (m_Jiki_No - 1), 0), New System.Drawing.Size(60, 240)), System.Drawing.GraphicsUnit.Pixel)
+                            '右
+                            g.DrawImage(Me.picJbk1_1_0_Bkf1_0_0.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jbk1_1_Px - 20 + 50 + 5, ch_Jbk1_1_Py - 20 - 35 + 40), New System.Drawing.Size(60, 25 * ch_Jbk1_1_BkfCn1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(60 * (m_Jiki_No - 1), 0), New System.Drawing.Size(60, 240)), System.Drawing.GraphicsUnit.Pixel)
+                        End If
+                        '足場
+                        g.DrawImage(Me.picJbk1_1_0.Image, ch_Jbk1_1_Px - 20, ch_Jbk1_1_Py - 20, 70, 70)
+                        ' Later draws cover earlier ones, so beams lie under the platforms and the
+                        ' last pieces sit on top.
+                        g.DrawImage(Me.picJbk1_1_0.Image, ch_Jbk1_1_Px - 20 - 50, ch_Jbk1_1_Py - 20 - 35, 70, 70)
+                        g.DrawImage(Me.picJbk1_1_0.Image, ch_Jbk1_1_Px - 20 + 50, ch_Jbk1_1_Py - 20 - 35, 70, 70)
+                        ' At Rt1_2 = 20 and Rt1_3 = 20 these shift 40 pixels inward and 40 up.
+                        g.DrawImage(Me.picJbk1_1_5.Image, ch_Jbk1_1_Px - 23 - 150 + 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 52 - 30 - 2 * ch_Jbk1_1_Rt1_3, 77, 134)
+                        g.DrawImage(Me.picJbk1_1_6.Image, ch_Jbk1_1_Px - 23 + 150 - 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 52 - 30 - 2 * ch_Jbk1_1_Rt1_3, 77, 134)
+                        g.DrawImage(Me.picJbk1_1_4.Image, ch_Jbk1_1_Px - 20 - 90 + 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 80 - 320 + 4 * ch_Jbk1_1_Rt1_3, 70, 191)
+                        g.DrawImage(Me.picJbk1_1_4.Image, ch_Jbk1_1_Px - 20 + 90 - 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 80 - 320 + 4 * ch_Jbk1_1_Rt1_3, 70, 191)
+                        ' This pair moves outward as Rt1_2 grows, unlike the pairs around it.
+                        g.DrawImage(Me.picJbk1_1_3.Image, ch_Jbk1_1_Px - 20 - 60 - 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 55 - 195 + 3 * ch_Jbk1_1_Rt1_3, 70, 140)
+                        g.DrawImage(Me.picJbk1_1_3.Image, ch_Jbk1_1_Px - 20 + 60 + 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 55 - 195 + 3 * ch_Jbk1_1_Rt1_3, 70, 140)
+                        ' These pieces move only sideways.
+                        g.DrawImage(Me.picJbk1_1_1.Image, ch_Jbk1_1_Px - 50 - 120 + 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 55 - 95, 130, 140)
+                        g.DrawImage(Me.picJbk1_1_2.Image, ch_Jbk1_1_Px - 50 + 120 - 2 * ch_Jbk1_1_Rt1_2, ch_Jbk1_1_Py - 55 - 95, 130, 140)
+                    End Using
                 End If
             End If
         End If
