@@ -62,6 +62,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(ch_Jiki1_1_Shot1_1_3Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_1.Dispose()
+                        rMatrix.Dispose()
                     End If
                     If ch_Jiki1_1_Shot1_1_3Wt1_1_No = 2 Then
                         Dim chJiki1_1Shot1_2 As Drawing.Graphics
@@ -78,6 +80,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(ch_Jiki1_1_Shot1_1_3Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_2.Dispose()
+                        rMatrix.Dispose()
                     End If
                     If ch_Jiki1_1_Shot1_1_3Wt1_1_No = 3 Then
                         Dim chJiki1_1Shot1_4 As Drawing.Graphics
@@ -98,6 +102,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(ch_Jiki1_1_Shot1_1_3Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_4.Dispose()
+                        rMatrix.Dispose()
                     End If
                     If ch_Jiki1_1_Shot1_1_3Wt1_1_No = 4 Then
                         Dim chJiki1_1Shot1_8 As Drawing.Graphics
@@ -116,6 +122,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(ch_Jiki1_1_Shot1_1_3Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_8.Dispose()
+                        rMatrix.Dispose()
                     End If
                 End If
             Next
@@ -142,6 +150,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_5Wt1_1_Stf(ch_Jiki1_1_Shot1_1_5Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_1.Dispose()
+                        rMatrix.Dispose()
                     End If
                     If ch_Jiki1_1_Shot1_1_5Wt1_1_No = 2 Then
                         Dim chJiki1_1Shot1_2 As Drawing.Graphics
@@ -163,6 +173,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_5Wt1_1_Stf(ch_Jiki1_1_Shot1_1_5Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_2.Dispose()
+                        rMatrix.Dispose()
                     End If
                     If ch_Jiki1_1_Shot1_1_5Wt1_1_No = 3 Then
                         Dim chJiki1_1Shot1_4 As Drawing.Graphics
@@ -179,6 +191,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_5Wt1_1_Stf(ch_Jiki1_1_Shot1_1_5Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_4.Dispose()
+                        rMatrix.Dispose()
                     End If
                     If ch_Jiki1_1_Shot1_1_5Wt1_1_No = 4 Then
                         Dim chJiki1_1Shot1_8 As Drawing.Graphics
@@ -196,6 +210,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_5Wt1_1_Stf(ch_Jiki1_1_Shot1_1_5Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_8.Dispose()
+                        rMatrix.Dispose()
                     End If
                 End If
             Next
@@ -220,6 +236,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_7Wt1_1_Stf(ch_Jiki1_1_Shot1_1_7Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_1.Dispose()
+                        rMatrix.Dispose()
                     End If
                     If ch_Jiki1_1_Shot1_1_7Wt1_1_No = 2 Then
                         Dim chJiki1_1Shot1_2 As Drawing.Graphics
@@ -238,6 +256,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_7Wt1_1_Stf(ch_Jiki1_1_Shot1_1_7Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_2.Dispose()
+                        rMatrix.Dispose()
                     End If
                     If ch_Jiki1_1_Shot1_1_7Wt1_1_No = 3 Then
                         Dim chJiki1_1Shot1_4 As Drawing.Graphics
@@ -254,6 +274,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_7Wt1_1_Stf(ch_Jiki1_1_Shot1_1_7Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_4.Dispose()
+                        rMatrix.Dispose()
                     End If
                     If ch_Jiki1_1_Shot1_1_7Wt1_1_No = 4 Then
                         Dim chJiki1_1Shot1_8 As Drawing.Graphics
@@ -274,6 +296,8 @@ Partial Public Class Form1
                                 ch_Jiki1_1_Shot1_1_7Wt1_1_Stf(ch_Jiki1_1_Shot1_1_7Wt1_1) = 2
                             End If
                         End If
+                        chJiki1_1Shot1_8.Dispose()
+                        rMatrix.Dispose()
                     End If
                 End If
             Next
