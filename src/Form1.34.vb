@@ -38,6 +38,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(picJiki1_1_Kou1_1_1.Image, ch_Jiki1_1_Px - 25 - 100, ch_Jiki1_1_Py - 25 - 110, 300, 300)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
 
                     If m_Jiki_No = 2 Then
@@ -47,6 +49,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(picJiki1_2_Kou1_1_1.Image, ch_Jiki1_1_Px - 25 - 100, ch_Jiki1_1_Py - 25 - 110, 300, 300)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
 
                     If m_Jiki_No = 3 Then
@@ -56,6 +60,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(picJiki1_3_Kou1_1_1.Image, ch_Jiki1_1_Px - 25 - 100, ch_Jiki1_1_Py - 25 - 110, 300, 300)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
 
                 End If
@@ -90,6 +96,10 @@ Partial Public Class Form1
                         g2 = Graphics.FromImage(CanvasWork)
                         g2.Transform = mtx2
                         g2.DrawImage(picJiki1_1_Kou1_1_1.Image, ch_Jiki1_1_Px - 25 - 100, ch_Jiki1_1_Py - 25 - 110, 300, 300)
+                        g.Dispose()
+                        mtx.Dispose()
+                        g2.Dispose()
+                        mtx2.Dispose()
 
                     End If
 
@@ -106,6 +116,10 @@ Partial Public Class Form1
                         g2 = Graphics.FromImage(CanvasWork)
                         g2.Transform = mtx2
                         g2.DrawImage(picJiki1_2_Kou1_1_1.Image, ch_Jiki1_1_Px - 25 - 100, ch_Jiki1_1_Py - 25 - 110, 300, 300)
+                        g.Dispose()
+                        mtx.Dispose()
+                        g2.Dispose()
+                        mtx2.Dispose()
 
                     End If
 
@@ -122,6 +136,10 @@ Partial Public Class Form1
                         g2 = Graphics.FromImage(CanvasWork)
                         g2.Transform = mtx2
                         g2.DrawImage(picJiki1_3_Kou1_1_1.Image, ch_Jiki1_1_Px - 25 - 100, ch_Jiki1_1_Py - 25 - 110, 300, 300)
+                        g.Dispose()
+                        mtx.Dispose()
+                        g2.Dispose()
+                        mtx2.Dispose()
 
                     End If
 
