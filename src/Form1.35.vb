@@ -186,9 +186,9 @@ Partial Public Class Form1
                                     ' The turn counter moves one step per frame according to this
                                     ' comparison. The drawn angle comes from Rot1_2, not from the
                                     ' radian value.
-                                    If ch_Teki1_1_Rot1_1(i) >= Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                    If ch_Teki1_1_Rot1_2(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                         ch_Teki1_1_Rot1_2(i) += 1
-                                    ElseIf ch_Teki1_1_Rot1_1(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                    ElseIf ch_Teki1_1_Rot1_2(i) > Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                         ch_Teki1_1_Rot1_2(i) -= 1
                                     End If
                                     ' Matrix.RotateAt takes degrees, so each step of Rot1_2 turns
@@ -222,6 +222,7 @@ Partial Public Class Form1
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 60), New Size(30, 60)), GraphicsUnit.Pixel)
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 60), New Size(30, 60)), GraphicsUnit.Pixel)
                                     End If
+                                    gr.Dispose()
                                 Else
                                     ' This is the same layout as the turning branch, drawn
                                     ' upright.
@@ -255,9 +256,9 @@ Partial Public Class Form1
                                 If ch_Teki1_1_Py(i) >= 70 Then
                                     Dim loMx11 As New Matrix
                                     ch_Teki1_1_Rot1_1(i) = Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15))
-                                    If ch_Teki1_1_Rot1_1(i) >= Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                    If ch_Teki1_1_Rot1_2(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                         ch_Teki1_1_Rot1_2(i) += 1
-                                    ElseIf ch_Teki1_1_Rot1_1(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                    ElseIf ch_Teki1_1_Rot1_2(i) > Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                         ch_Teki1_1_Rot1_2(i) -= 1
                                     End If
                                     loMx11.RotateAt(ch_Teki1_1_Rot1_2(i), New Point(ch_Teki1_1_Px(i) + 15, ch_Teki1_1_Py(i) + 15))
@@ -270,6 +271,7 @@ Partial Public Class Form1
                                     gr.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
                                     gr.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 60), New Size(30, 60)), GraphicsUnit.Pixel)
                                     gr.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 60), New Size(30, 60)), GraphicsUnit.Pixel)
+                                    gr.Dispose()
                                 Else
                                     Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                     Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
@@ -292,9 +294,9 @@ Partial Public Class Form1
                                     If i >= 126 And i <= 130 Or i >= 136 And i <= 140 Then
                                         Dim loMx11 As New Matrix
                                         ch_Teki1_1_Rot1_1(i) = Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15))
-                                        If ch_Teki1_1_Rot1_1(i) >= Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                        If 2.25 * ch_Teki1_1_Rot1_3(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                             ch_Teki1_1_Rot1_3(i) += 1
-                                        ElseIf ch_Teki1_1_Rot1_1(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                        ElseIf 2.25 * ch_Teki1_1_Rot1_3(i) > Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                             ch_Teki1_1_Rot1_3(i) -= 1
                                         End If
                                         ' The barrel turns 2.25 degrees per step of Rot1_3. CInt
@@ -317,15 +319,16 @@ Partial Public Class Form1
                                         ' under it. The 120x120 square at (Px−45, Py−45) has the
                                         ' same centre, (Px+15, Py+15), as the pivot.
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                                        gr.Dispose()
 
                                     End If
                                     ' This group draws the same layers as the group above.
                                     If i >= 146 And i <= 150 Or i >= 156 And i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
                                         Dim loMx11 As New Matrix
                                         ch_Teki1_1_Rot1_1(i) = Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15))
-                                        If ch_Teki1_1_Rot1_1(i) >= Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                        If 2.25 * ch_Teki1_1_Rot1_3(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                             ch_Teki1_1_Rot1_3(i) += 1
-                                        ElseIf ch_Teki1_1_Rot1_1(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                        ElseIf 2.25 * ch_Teki1_1_Rot1_3(i) > Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                             ch_Teki1_1_Rot1_3(i) -= 1
                                         End If
                                         loMx11.RotateAt(CInt(2.25 * ch_Teki1_1_Rot1_3(i)), New Point(ch_Teki1_1_Px(i) + 15, ch_Teki1_1_Py(i) + 15))
@@ -337,6 +340,7 @@ Partial Public Class Form1
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1_V0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45 + 50 * ch_Teki1_1_Rt1_5(i), 120, 120)
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1_V0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45 + 70 * ch_Teki1_1_Rt1_5(i), 120, 120)
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                                        gr.Dispose()
 
                                     End If
                                 Else
@@ -357,9 +361,9 @@ Partial Public Class Form1
                                     If i >= 126 And i <= 130 Or i >= 136 And i <= 140 Then
                                         Dim loMx11 As New Matrix
                                         ch_Teki1_1_Rot1_1(i) = Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15))
-                                        If ch_Teki1_1_Rot1_1(i) >= Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                        If 2.25 * ch_Teki1_1_Rot1_3(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                             ch_Teki1_1_Rot1_3(i) += 1
-                                        ElseIf ch_Teki1_1_Rot1_1(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                        ElseIf 2.25 * ch_Teki1_1_Rot1_3(i) > Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                             ch_Teki1_1_Rot1_3(i) -= 1
                                         End If
                                         loMx11.RotateAt(CInt(2.25 * ch_Teki1_1_Rot1_3(i)), New Point(ch_Teki1_1_Px(i) + 15, ch_Teki1_1_Py(i) + 15))
@@ -401,15 +405,16 @@ Partial Public Class Form1
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 45 - 2 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 45 + 3 * ch_Teki1_1_Rt1_3(i)), New Size(60, 120)), New Rectangle(New Point(0, 0), New Size(60, 120)), GraphicsUnit.Pixel)
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 45 + 60 + 2 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 45 + 3 * ch_Teki1_1_Rt1_3(i)), New Size(60, 120)), New Rectangle(New Point(60, 0), New Size(60, 120)), GraphicsUnit.Pixel)
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                                        gr.Dispose()
 
                                     End If
                                     ' This group draws the same layers as the group above.
                                     If i >= 146 And i <= 150 Or i >= 156 And i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
                                         Dim loMx11 As New Matrix
                                         ch_Teki1_1_Rot1_1(i) = Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15))
-                                        If ch_Teki1_1_Rot1_1(i) >= Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                        If 2.25 * ch_Teki1_1_Rot1_3(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                             ch_Teki1_1_Rot1_3(i) += 1
-                                        ElseIf ch_Teki1_1_Rot1_1(i) < Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) Then
+                                        ElseIf 2.25 * ch_Teki1_1_Rot1_3(i) > Math.Atan2((ch_Jiki1_1_Py + 25) - (ch_Teki1_1_Py(i) + 15), (ch_Jiki1_1_Px + 30) - (ch_Teki1_1_Px(i) + 15)) * 180 / Math.PI - 90 Then
                                             ch_Teki1_1_Rot1_3(i) -= 1
                                         End If
                                         loMx11.RotateAt(CInt(2.25 * ch_Teki1_1_Rot1_3(i)), New Point(ch_Teki1_1_Px(i) + 15, ch_Teki1_1_Py(i) + 15))
@@ -440,6 +445,7 @@ Partial Public Class Form1
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 45 - 2 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 45 + 3 * ch_Teki1_1_Rt1_3(i)), New Size(60, 120)), New Rectangle(New Point(0, 0), New Size(60, 120)), GraphicsUnit.Pixel)
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 45 + 60 + 2 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 45 + 3 * ch_Teki1_1_Rt1_3(i)), New Size(60, 120)), New Rectangle(New Point(60, 0), New Size(60, 120)), GraphicsUnit.Pixel)
                                         gr.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                                        gr.Dispose()
 
                                     End If
                                 Else
