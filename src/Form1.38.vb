@@ -30,6 +30,7 @@ Partial Public Class Form1
                             ' the square stays centred on Px, Py and grows from 4 to 18. At 時間Y =
                             ' 3 it is 10 x 10 at Px - 5.
                             g.DrawImage(Me.picMyshot1ygr_s.Image, ch_Jiki1_1_Stb1_1_Shot1_1_7Wt1_1_Px(敵, 時間X, 時間Y) - 2 - 時間Y, ch_Jiki1_1_Stb1_1_Shot1_1_7Wt1_1_Py(敵, 時間X, 時間Y) - 2 - 時間Y, 2 * 2 + 2 * 時間Y, 2 * 2 + 2 * 時間Y)
+                            g.Dispose()
                         End If
                     Next 時間Y
                 Next 時間X
@@ -44,6 +45,7 @@ Partial Public Class Form1
                             '画像の座標を設定し、画像を表示します。
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(Me.picMyshot1ygr_s.Image, ch_Jiki1_1_Stb1_1_Shot1_1_5Wt1_1_Px(敵, 時間X, 時間Y) - 2 - 時間Y, ch_Jiki1_1_Stb1_1_Shot1_1_5Wt1_1_Py(敵, 時間X, 時間Y) - 2 - 時間Y, 2 * 2 + 2 * 時間Y, 2 * 2 + 2 * 時間Y)
+                            g.Dispose()
                         End If
                     Next 時間Y
                 Next 時間X
@@ -57,6 +59,7 @@ Partial Public Class Form1
                             '画像の座標を設定し、画像を表示します。
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
                             g.DrawImage(Me.picMyshot1ygr_s.Image, ch_Jiki1_1_Stb1_1_Shot1_1_3Wt1_1_Px(敵, 時間X, 時間Y) - 2 - 時間Y, ch_Jiki1_1_Stb1_1_Shot1_1_3Wt1_1_Py(敵, 時間X, 時間Y) - 2 - 時間Y, 2 * 2 + 2 * 時間Y, 2 * 2 + 2 * 時間Y)
+                            g.Dispose()
                         End If
                     Next 時間Y
                 Next 時間X
@@ -112,6 +115,8 @@ Partial Public Class Form1
                                         ' flag stays at 2, so it appears for a single frame.
                                         bl_Ray2_ww1_stf(敵, レイカウント) = 2
                                     End If
+                                    g.Dispose()
+                                    MatrixTemp.Dispose()
                                 End If
 
                                 If (m_Jiki_No = 2) Then
@@ -130,6 +135,8 @@ Partial Public Class Form1
                                         bl_Ray2_ww1_stf(敵, レイカウント) = 2
 
                                     End If
+                                    g.Dispose()
+                                    MatrixTemp.Dispose()
                                 End If
 
                                 If (m_Jiki_No = 3) Then
@@ -148,6 +155,8 @@ Partial Public Class Form1
                                         bl_Ray2_ww1_stf(敵, レイカウント) = 2
 
                                     End If
+                                    g.Dispose()
+                                    MatrixTemp.Dispose()
                                 End If
 
                             End If
@@ -170,16 +179,19 @@ Partial Public Class Form1
                                         ' The side is 2 * 時間Y, centred on Px, Py, so it runs from
                                         ' 0 at 時間Y = 0, where nothing shows, to 14 at 7.
                                         g.DrawImage(Me.picMyshot1ygb.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(敵, レイカウント, 時間Y) - 時間Y, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(敵, レイカウント, 時間Y) - 時間Y, 2 * 時間Y, 2 * 時間Y)
+                                        g.Dispose()
 
                                     End If
                                     If (m_Jiki_No = 2) Then
                                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                         g.DrawImage(Me.picMyshot1yg.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(敵, レイカウント, 時間Y) - 時間Y, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(敵, レイカウント, 時間Y) - 時間Y, 2 * 時間Y, 2 * 時間Y)
+                                        g.Dispose()
 
                                     End If
                                     If (m_Jiki_No = 3) Then
                                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                         g.DrawImage(Me.picMyshot1ygy.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(敵, レイカウント, 時間Y) - 時間Y, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(敵, レイカウント, 時間Y) - 時間Y, 2 * 時間Y, 2 * 時間Y)
+                                        g.Dispose()
 
                                     End If
 
@@ -230,11 +242,14 @@ Partial Public Class Form1
                                     ' 40 at x - 20; BonBon_Cnt = 5 gives 20 x 20 at x - 10; equal
                                     ' values give zero size.
                                     g.DrawImage(Me.picLockMk1_1.Image, ch_Jiki1_1_Lock1_1_x(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), ch_Jiki1_1_Lock1_1_y(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)))
+                                    g.Dispose()
+                                    MatrixTemp.Dispose()
 
                                 Else
                                     ' Other backgrounds draw the same marker with no transform.
                                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                     g.DrawImage(Me.picLockMk1_1.Image, ch_Jiki1_1_Lock1_1_x(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), ch_Jiki1_1_Lock1_1_y(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)))
+                                    g.Dispose()
 
                                 End If
 
@@ -251,11 +266,14 @@ Partial Public Class Form1
                                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                     g.Transform = MatrixTemp
                                     g.DrawImage(Me.picLockMk1_2.Image, ch_Jiki1_1_Lock1_1_x(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), ch_Jiki1_1_Lock1_1_y(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)))
+                                    g.Dispose()
+                                    MatrixTemp.Dispose()
 
                                 Else
 
                                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                     g.DrawImage(Me.picLockMk1_2.Image, ch_Jiki1_1_Lock1_1_x(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), ch_Jiki1_1_Lock1_1_y(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)))
+                                    g.Dispose()
 
                                 End If
 
@@ -271,11 +289,14 @@ Partial Public Class Form1
                                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                     g.Transform = MatrixTemp
                                     g.DrawImage(Me.picLockMk1_3.Image, ch_Jiki1_1_Lock1_1_x(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), ch_Jiki1_1_Lock1_1_y(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)))
+                                    g.Dispose()
+                                    MatrixTemp.Dispose()
 
                                 Else
 
                                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                     g.DrawImage(Me.picLockMk1_3.Image, ch_Jiki1_1_Lock1_1_x(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), ch_Jiki1_1_Lock1_1_y(敵) - 1 * 2 * (ch_Jiki1_1_Lock1_1_cn(敵)) + 1 * 2 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)), 4 * (ch_Jiki1_1_Lock1_1_cn(敵)) - 4 * (ch_Teki1_1_BonBon_Cnt(敵)))
+                                    g.Dispose()
 
                                 End If
 
@@ -305,6 +326,7 @@ Partial Public Class Form1
                     ' side is 0 and at 400 it is 158, just short of the 160-pixel square that the
                     ' next phase draws at (Px - 55, Py - 280).
                     g.DrawImage(Me.picLockPn1_1.Image, ch_Jiki1_1_Px - 55 + 1 * 40 * 2 - (m_GameTime - 321), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 - (m_GameTime - 321), 1 * 2 * (m_GameTime - 321), 1 * 2 * (m_GameTime - 321))
+                    g.Dispose()
 
                 End If
 
@@ -324,6 +346,7 @@ Partial Public Class Form1
                     ' row, so the gap opens mostly upward.
                     g.DrawImage(Me.picLockPn1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St)), New Size(40 * 2, 40 * 2)), New Rectangle(New Point(0, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
                     g.DrawImage(Me.picLockPn1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 1 * 40 * 2 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St)), New Size(40 * 2, 40 * 2)), New Rectangle(New Point(40 * 2, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
+                    g.Dispose()
 
                 End If
 
@@ -339,6 +362,7 @@ Partial Public Class Form1
                     g.DrawImage(Me.picLockPn1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 1 * 40 * 2 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901)), New Size(40 * 2 - (m_GameTime - 3901), 40 * 2 - (m_GameTime - 3901))), New Rectangle(New Point(40 * 2, 0), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
                     g.DrawImage(Me.picLockPn1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901)), New Size(40 * 2 - (m_GameTime - 3901), 40 * 2 - (m_GameTime - 3901))), New Rectangle(New Point(0, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
                     g.DrawImage(Me.picLockPn1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 1 * 40 * 2 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901)), New Size(40 * 2 - (m_GameTime - 3901), 40 * 2 - (m_GameTime - 3901))), New Rectangle(New Point(40 * 2, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
+                    g.Dispose()
 
                 End If
 
@@ -350,6 +374,7 @@ Partial Public Class Form1
                 If (m_GameTime >= 321) And (m_GameTime <= 400) Then
                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                     g.DrawImage(Me.picLockPn2_1.Image, ch_Jiki1_1_Px - 55 + 1 * 40 * 2 - (m_GameTime - 321), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 - (m_GameTime - 321), 1 * 2 * (m_GameTime - 321), 1 * 2 * (m_GameTime - 321))
+                    g.Dispose()
 
 
                 End If
@@ -361,6 +386,7 @@ Partial Public Class Form1
 
                     g.DrawImage(Me.picLockPn2_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St)), New Size(40 * 2, 40 * 2)), New Rectangle(New Point(0, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
                     g.DrawImage(Me.picLockPn2_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 1 * 40 * 2 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St)), New Size(40 * 2, 40 * 2)), New Rectangle(New Point(40 * 2, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
+                    g.Dispose()
 
                 End If
 
@@ -371,6 +397,7 @@ Partial Public Class Form1
                     g.DrawImage(Me.picLockPn2_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 1 * 40 * 2 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901)), New Size(40 * 2 - (m_GameTime - 3901), 40 * 2 - (m_GameTime - 3901))), New Rectangle(New Point(40 * 2, 0), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
                     g.DrawImage(Me.picLockPn2_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901)), New Size(40 * 2 - (m_GameTime - 3901), 40 * 2 - (m_GameTime - 3901))), New Rectangle(New Point(0, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
                     g.DrawImage(Me.picLockPn2_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 1 * 40 * 2 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901)), New Size(40 * 2 - (m_GameTime - 3901), 40 * 2 - (m_GameTime - 3901))), New Rectangle(New Point(40 * 2, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
+                    g.Dispose()
 
                 End If
 
@@ -382,6 +409,7 @@ Partial Public Class Form1
                 If (m_GameTime >= 321) And (m_GameTime <= 400) Then
                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                     g.DrawImage(Me.picLockPn3_1.Image, ch_Jiki1_1_Px - 55 + 1 * 40 * 2 - (m_GameTime - 321), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 - (m_GameTime - 321), 1 * 2 * (m_GameTime - 321), 1 * 2 * (m_GameTime - 321))
+                    g.Dispose()
 
 
                 End If
@@ -393,6 +421,7 @@ Partial Public Class Form1
 
                     g.DrawImage(Me.picLockPn3_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St)), New Size(40 * 2, 40 * 2)), New Rectangle(New Point(0, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
                     g.DrawImage(Me.picLockPn3_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 1 * 40 * 2 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St)), New Size(40 * 2, 40 * 2)), New Rectangle(New Point(40 * 2, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
+                    g.Dispose()
 
                 End If
 
@@ -403,6 +432,7 @@ Partial Public Class Form1
                     g.DrawImage(Me.picLockPn3_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 1 * 40 * 2 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901)), New Size(40 * 2 - (m_GameTime - 3901), 40 * 2 - (m_GameTime - 3901))), New Rectangle(New Point(40 * 2, 0), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
                     g.DrawImage(Me.picLockPn3_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901)), New Size(40 * 2 - (m_GameTime - 3901), 40 * 2 - (m_GameTime - 3901))), New Rectangle(New Point(0, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
                     g.DrawImage(Me.picLockPn3_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 1 * 40 * 2 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 1 * 40 * 2 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St) + 1 / 2 * (m_GameTime - 3901)), New Size(40 * 2 - (m_GameTime - 3901), 40 * 2 - (m_GameTime - 3901))), New Rectangle(New Point(40 * 2, 40 * 2), New Size(40 * 2, 40 * 2)), GraphicsUnit.Pixel)
+                    g.Dispose()
 
                 End If
 
