@@ -50,6 +50,8 @@ Partial Public Class Form1
                         g_object.DrawImage(Me.picItem1_1.Image, _
                                            New Rectangle(New Point(Me.ch_Item1_1_x(ii, jj), Me.ch_Item1_1_y(ii, jj) + 16 + Me.ch_Item1_1_acn(ii, jj)), New Size(32, 16)), _
                                            New Rectangle(New Point(0, 16), New Size(32, 16)), GraphicsUnit.Pixel)
+                        g_object.Dispose()
+                        newMatrix.Dispose()
                     End If
 
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
@@ -68,6 +70,8 @@ Partial Public Class Form1
                         g_object.DrawImage(Me.picItem1_1.Image, _
                                            New Rectangle(New Point(Me.ch_Item1_1_x(ii, jj), Me.ch_Item1_1_y(ii, jj) + 16 + Me.ch_Item1_1_acn(ii, jj)), New Size(32, 16)), _
                                            New Rectangle(New Point(0, 16), New Size(32, 16)), GraphicsUnit.Pixel)
+                        g_object.Dispose()
+                        newMatrix.Dispose()
                     End If
 
                 End If
