@@ -15,6 +15,9 @@ Partial Public Class Form1
                 Dim drawPoint As New Point(172 + V_Random.Next(10) - V_Random.Next(10), 330 + V_Random.Next(10) - V_Random.Next(10))
                 Dim myGraphics As Graphics = Graphics.FromImage(CanvasWork)
                 myGraphics.DrawString("GAME OVER", myFont, myBrush, drawPoint)
+                myGraphics.Dispose()
+                myBrush.Dispose()
+                myFont.Dispose()
             End If
             If m_Score_On = 1 Then
                 If m_Jiki_No = 1 Then 'GIRL
@@ -27,7 +30,11 @@ Partial Public Class Form1
                     myGraphics.DrawString("SCORE : " & Str(m_Score), myFont, myBrush, drawPoint)
                     Dim myBrush2 As New SolidBrush(Color.Yellow)
                     Dim drawPoint2 As New Point(135, 2)
-                    Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush2, drawPoint2)
+                    myGraphics.DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush2, drawPoint2)
+                    myGraphics.Dispose()
+                    myBrush2.Dispose()
+                    myBrush.Dispose()
+                    myFont.Dispose()
                 End If
 
                 If m_Jiki_No = 2 Then 'MAYUMI
@@ -38,7 +45,11 @@ Partial Public Class Form1
                     myGraphics.DrawString("SCORE : " & Str(m_Score), myFont, myBrush, drawPoint)
                     Dim myBrush2 As New SolidBrush(Color.OrangeRed)
                     Dim drawPoint2 As New Point(135, 2)
-                    Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush2, drawPoint2)
+                    myGraphics.DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush2, drawPoint2)
+                    myGraphics.Dispose()
+                    myBrush2.Dispose()
+                    myBrush.Dispose()
+                    myFont.Dispose()
                 End If
 
                 If m_Jiki_No = 3 Then 'KATSUMI
@@ -49,7 +60,11 @@ Partial Public Class Form1
                     myGraphics.DrawString("SCORE : " & Str(m_Score), myFont, myBrush, drawPoint)
                     Dim myBrush2 As New SolidBrush(Color.Cyan)
                     Dim drawPoint2 As New Point(135, 2)
-                    Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush2, drawPoint2)
+                    myGraphics.DrawString("HISCORE : " & Str(m_HiScore), myFont, myBrush2, drawPoint2)
+                    myGraphics.Dispose()
+                    myBrush2.Dispose()
+                    myBrush.Dispose()
+                    myFont.Dispose()
                 End If
 
             End If
@@ -80,6 +95,8 @@ Partial Public Class Form1
             V_Graphics = Graphics.FromImage(CanvasWork)
             V_Graphics.DrawImage(Me.picBack2_0_0.Image, V_Rectangle1, 0, 0, B270, B480, GraphicsUnit.Pixel, V_ImageAttributes)
             V_Graphics.DrawImage(Me.picBack2_0_0.Image, V_Rectangle2, 0, 0, B270, B480, GraphicsUnit.Pixel, V_ImageAttributes)
+            V_Graphics.Dispose()
+            V_ImageAttributes.Dispose()
 
         End If
 
@@ -148,6 +165,7 @@ Partial Public Class Form1
             Dim V_Rectangle As New Rectangle(-10 - 0.5 * On_Px + V_Random.Next(10) - V_Random.Next(10), -10 - 0.5 * On_Py + V_Random.Next(10) - V_Random.Next(10), B270 + 20 + On_Px, B480 + 20 + On_Py)
             Im_Graphics = Graphics.FromImage(CanvasWork)
             Im_Graphics.DrawImage(PicOnScreen1.Image, V_Rectangle, 0, 0, B270, B480, GraphicsUnit.Pixel, V_ImageAttributes)
+            Im_Graphics.Dispose()
 
             If igs1_1 = 5 Then
                 On2_Cnt += 1
@@ -183,9 +201,12 @@ Partial Public Class Form1
                 Dim V_Rectangle2 As New Rectangle(-10 - 0.5 * On2_Px + V_Random2.Next(10) - V_Random2.Next(10), -10 - 0.5 * On2_Py + V_Random2.Next(10) - V_Random2.Next(10), B270 + 20 + On2_Px, B480 + 20 + On2_Py)
                 Dim Im_Graphics2 As Graphics = Graphics.FromImage(CanvasWork)
                 Im_Graphics2.DrawImage(picOnScreen2.Image, V_Rectangle2, 0, 0, B270, B480, GraphicsUnit.Pixel, V_ImageAttributes)
+                Im_Graphics2.Dispose()
+                V_ImageAttributes2.Dispose()
 
 
             End If
+            V_ImageAttributes.Dispose()
 
         End If
 
@@ -238,7 +259,11 @@ Partial Public Class Form1
 
         DisplayJikiSelect(CanvasWork)
         DisplayTitle(CanvasWork)
+        Dim OldImage1 As Image = PicOnScreen1.Image
+        Dim OldImage2 As Image = picOnScreen2.Image
         DisplayFillter(CanvasWork)
+        If OldImage1 IsNot Nothing AndAlso OldImage1 IsNot PicOnScreen1.Image AndAlso OldImage1 IsNot picOnScreen2.Image Then OldImage1.Dispose()
+        If OldImage2 IsNot Nothing AndAlso OldImage2 IsNot OldImage1 AndAlso OldImage2 IsNot PicOnScreen1.Image AndAlso OldImage2 IsNot picOnScreen2.Image Then OldImage2.Dispose()
         ' The counter advances after drawing and before moving, so every move, stage check and
         ' pattern window below sees the next frame's value.
         m_GameTime += 1
