@@ -124,7 +124,7 @@ Partial Public Class Form1
     ''' the next volley starts from slots 0 to 2.
     ''' </summary>
     Public Sub InitJiki1_1Shot1_1_3Wt1_1()
-        For k As Integer = 0 To 7
+        For k As Integer = 0 To ch_Jiki1_1_Shot1_1_3Wt1_1_MAX
 
             ch_Jiki1_1_Shot1_1_3Wt1_1_Px(k) = -5550
             ch_Jiki1_1_Shot1_1_3Wt1_1_Py(k) = -5550
