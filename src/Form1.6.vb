@@ -59,11 +59,11 @@ Partial Public Class Form1
 #End Region
 #Region "初期"
     ''' <summary>
-    ''' Resets shot slots 0-7 and their hit flags. With Py_Ft and Py_St at 0, no round fires until
+    ''' Resets all shot slots and their hit flags. With Py_Ft and Py_St at 0, no round fires until
     ''' Py_Ft is set to 1.
     ''' </summary>
     Public Sub InitJiki1_1Shot1_1_5Wt1_1()
-        For k As Integer = 0 To 7
+        For k As Integer = 0 To ch_Jiki1_1_Shot1_1_5Wt1_1_MAX
             ch_Jiki1_1_Shot1_1_5Wt1_1_Px(k) = -5550
             ch_Jiki1_1_Shot1_1_5Wt1_1_Py(k) = -5550
             ch_Jiki1_1_Shot1_1_5Wt1_1_Dx(k) = 0
