@@ -272,6 +272,22 @@ Partial Public Class Form1
                                    End If
                                End If
                            End If
+                           ' Once no segment from 1 to 16 is still active, segment 19 is checked
+                           ' against the same 800 margin on its own.
+                           If b = 19 Then
+                               If sp_bl_1y_Ray2_ww1_x(k, 19) > B270 + 800 Or sp_bl_1y_Ray2_ww1_x(k, 19) < -800 Or sp_bl_1y_Ray2_ww1_y(k, 19) > B480 + 800 Or sp_bl_1y_Ray2_ww1_y(k, 19) < -800 Then
+                                   Dim restActive As Boolean = False
+                                   For b3 As Integer = 1 To 16
+                                       If sp_bl_1y_Ray2_ww1_active(k, b3) = 1 Then restActive = True
+                                   Next b3
+                                   If Not restActive Then
+                                       sp_bl_1y_Ray2_ww1_active(k, 19) = 2
+                                       bl_Ray2_ww1_Set_Active(k) = 2
+                                       bl_Ray2_ww1_St(k) = -1000
+                                       sp_bl_1y_Ray2_ww1_rot(k, 20) = 0
+                                   End If
+                               End If
+                           End If
                        End If
                    Next b
                Next k
