@@ -63,13 +63,13 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' All 8 slot arrays, and Stb with 246 enemy columns, must already be allocated.
+    ''' All slot arrays, and Stb with 246 enemy columns, must already be allocated.
     ''' </summary>
     Public Sub InitJiki1_1Shot1_1_7Wt1_1()
         Dim i As Integer
         Dim k As Integer
 
-        For i = 0 To 7
+        For i = 0 To ch_Jiki1_1_Shot1_1_7Wt1_1_MAX
             ch_Jiki1_1_Shot1_1_7Wt1_1_Px(i) = -5550
             ch_Jiki1_1_Shot1_1_7Wt1_1_Py(i) = -5550
             ch_Jiki1_1_Shot1_1_7Wt1_1_Dx(i) = 0 '移動量0
@@ -91,7 +91,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' m_Suu must be 0 to 7. This leaves the slot's Stb row as it was.
+    ''' m_Suu must be 0 to ch_Jiki1_1_Shot1_1_7Wt1_1_MAX. This leaves the slot's Stb row as it was.
     ''' </summary>
     Public Sub PutJiki1_1Shot1_1_7Wt1_1(ByVal m_Suu As Integer)
         ch_Jiki1_1_Shot1_1_7Wt1_1_Px(m_Suu) = ch_Jiki1_1_Px + 10
