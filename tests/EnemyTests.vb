@@ -23,6 +23,21 @@ Public Class EnemyTests
                 Assert.Equal(Game.ColourOf(g.F.picTeki1_0_1).ToArgb(), g.Screen().GetPixel(e(1), e(2)).ToArgb())
             Next
         End Using
+        ' A turret that has stood below the 70 line for 100 frames turns its body to face the ship.
+        Using g As New Game()
+            g.Stage1()
+            Dim act = g.Arr("ch_Teki1_1_Active"), py = g.Arr("ch_Teki1_1_Py"), px = g.Arr("ch_Teki1_1_Px")
+            Dim below(165) As Integer, t As Integer = -1
+            Do While t < 0 And g.Time < 3200
+                g.Tick()
+                For i As Integer = 126 To 165
+                    below(i) = If(CInt(act.GetValue(i)) = 1 And CInt(py.GetValue(i)) >= 70, below(i) + 1, 0)
+                    If below(i) = 100 Then t = i
+                Next
+            Loop
+            Dim aim As Double = Math.Atan2(CInt(g("ch_Jiki1_1_Py")) + 25 - (CInt(py.GetValue(t)) + 15), CInt(g("ch_Jiki1_1_Px")) + 30 - (CInt(px.GetValue(t)) + 15)) * 180 / Math.PI - 90
+            Assert.InRange(CInt(g.Arr("ch_Teki1_1_Rot1_2").GetValue(t)), aim - 3, aim + 3)
+        End Using
     End Sub
 
     <Fact>
@@ -85,6 +100,19 @@ Public Class EnemyTests
                 Next
             Next
             Assert.True(inBox)
+        End Using
+        ' Stage 3's fifth ring, at an enemy's count 25, goes out in slots 36 to 44.
+        Using g As New Game()
+            g.F.Stage3ToolStripMenuItem.PerformClick()
+            Dim cnt = g.Arr("ch_Teki1_1_V_En_Val1_1_0_cnt"), act = g.Arr("ch_Teki1_1_V_En_Val1_1_0_active")
+            Dim i As Integer = -1
+            Do While i < 0 And g.Time < 3200
+                g.Tick()
+                i = Array.IndexOf(cnt.Cast(Of Integer)().ToArray(), 25)
+            Loop
+            For j As Integer = 36 To 44
+                Assert.Equal(1, CInt(act.GetValue(i, j)))
+            Next
         End Using
     End Sub
 

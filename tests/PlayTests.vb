@@ -125,7 +125,19 @@ Public Class PlayTests
             g.F.Stage3ToolStripMenuItem.PerformClick()
             Assert.Equal(3, CInt(g("m_Back_No")))
             Assert.Equal(0, g.Time)
-            g.F.Stage7ToolStripMenuItem.PerformClick()
+            ' Shots still flying when a stage is picked are all cleared, not only slots 0 to 7.
+            Dim stages = {g.F.Stage7ToolStripMenuItem, g.F.Stage3ToolStripMenuItem, g.F.Stage7ToolStripMenuItem}
+            Dim shotKeys = {Keys.Space, Keys.V, Keys.B}, kinds = {"3", "5", "7"}
+            For k As Integer = 0 To 2
+                Dim name As String = "ch_Jiki1_1_Shot1_1_" & kinds(k) & "Wt1_1_Active"
+                g.TickTo(300)
+                g.KeyDown(shotKeys(k))
+                g.Tick(12)
+                g.KeyUp(shotKeys(k))
+                Assert.True(g.Arr(name).Cast(Of Integer)().Skip(8).Sum() > 0)
+                stages(k).PerformClick()
+                Assert.Equal(0, g.Arr(name).Cast(Of Integer)().Sum())
+            Next
             g.TickTo(5950)
             Assert.Equal(7, CInt(g("m_Back_No")))
             Assert.True(g.Count(Color.Cyan, New Rectangle(190, 130, 200, 40)) > 20)
