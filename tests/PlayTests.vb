@@ -43,6 +43,22 @@ Public Class PlayTests
             g.Tick()
             Assert.Equal(275, CInt(g("ch_Jiki1_1_Px")))
             Assert.Equal(450, CInt(g("ch_Jiki1_1_Py")))
+            ' In 2.1d (Q) both halves of a banking frame come from that 50 px frame of the strip.
+            Dim frame0 = Color.FromArgb(10, 200, 30), frame1 = Color.FromArgb(200, 10, 130)
+            Dim strip As New Bitmap(500, 60)
+            Using gr As Graphics = Graphics.FromImage(strip)
+                gr.Clear(frame0)
+                gr.FillRectangle(New SolidBrush(frame1), 50, 0, 50, 60)
+            End Using
+            g.F.picJiki1_2.Image = strip
+            g.F.Stage2ToolStripMenuItem.PerformClick()
+            g.TickTo(300)
+            g.KeyDown(Keys.Q)
+            g("ch_Jiki1_1_Acn") = 1
+            g.Tick()
+            ship = New Rectangle(CInt(g("ch_Jiki1_1_Px")), CInt(g("ch_Jiki1_1_Py")), 50, 50)
+            Assert.Equal(0, g.Count(frame0, ship))
+            Assert.True(g.Count(frame1, ship) > 1500)
         End Using
     End Sub
 
@@ -148,7 +164,7 @@ Public Class PlayTests
     Public Sub J8_ScoreOptionTakesTheScoreOffTheFrame()
         Using g As New Game()
             g.Stage1()
-            g.TickTo(210)
+            g.TickTo(300)
             Dim top As New Rectangle(0, 0, 300, 14)
             Assert.True(g.Count(Color.Yellow, top) > 20)
             g.F.ScoreToolStripMenuItem.PerformClick()
