@@ -15,6 +15,7 @@ Partial Public Class Form1
 	''' </summary>
 	Public Sub DisplayJiki(ByVal CanvasWork As Bitmap)
 		Dim ch_Jiki1 As Integer
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		
 		' Nothing here runs before m_GameTime reaches 201, not even the hit countdown, so
 		' BonBon_Cnt does not advance until then.
@@ -49,22 +50,22 @@ Partial Public Class Form1
 					' Double values that Option Strict Off turns into Integer by banker's
 					' rounding. With Sx1_1 = 0, Px = 100 gives 108.5, which becomes 108, and Px =
 					' 101 gives 109.5, which becomes 110.
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 4.5 + 1 + 3, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25 + 4.5 + 1 - 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 4.5 + 1 + 3, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25 + 4.5 + 1 - 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
 					' Split mode draws the ship as two 25 px halves. The left half is stretched by
 					' Sx1_1/Sy1_1 and grows leftward because its x is Px - Sx1_1. The right half
 					' is stretched by Sx1_2/Sy1_2. Subtracting half of the extra height keeps each
 					' half centred vertically. Both halves come from the 50 px frame Acn, source x
 					' 50 * Acn for the left half and 25 + 50 * Acn for the right.
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picJiki1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picJiki1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)), New System.Drawing.Rectangle(New System.Drawing.Point(25 + 50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picJiki1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picJiki1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)), New System.Drawing.Rectangle(New System.Drawing.Point(25 + 50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
 					'１上のの場合、キャラの移動表示
 				Else
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 - 11, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 + 11 + 1, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 - 11, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1yg.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 + 11 + 1, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
 					' Single mode draws one unstretched 50x60 frame with source x = 50 * Acn. At
 					' Acn = 9 it reads x 450 to 500 of the strip.
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picJiki1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New System.Drawing.Size(50, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(50, 60)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picJiki1_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New System.Drawing.Size(50, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(50, 60)), System.Drawing.GraphicsUnit.Pixel)
 				End If 
 			End If 
 			'**キャラクタ自機処理 2**
@@ -87,15 +88,15 @@ Partial Public Class Form1
 				End If 
 				'２したの場合、キャラの移動表示
 				If D2_1D = 1 Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1ygb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 4.5 + 1 + 3, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1ygb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25 + 4.5 + 1 - 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picJiki1_2.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picJiki1_2.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)), New System.Drawing.Rectangle(New System.Drawing.Point(25 + 50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1ygb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 4.5 + 1 + 3, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1ygb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25 + 4.5 + 1 - 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picJiki1_2.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picJiki1_2.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)), New System.Drawing.Rectangle(New System.Drawing.Point(25 + 50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
 					'１上のの場合、キャラの移動表示
 				Else
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1ygb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 - 11, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1ygb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 + 11 + 1, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picJiki1_2.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New System.Drawing.Size(50, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(50, 60)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1ygb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 - 11, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1ygb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 + 11 + 1, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picJiki1_2.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New System.Drawing.Size(50, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(50, 60)), System.Drawing.GraphicsUnit.Pixel)
 				End If 
 			End If 
 			'**キャラクタ自機処理 3**
@@ -118,15 +119,15 @@ Partial Public Class Form1
 				End If 
 				'２したの場合、キャラの移動表示
 				If D2_1D = 1 Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1ygy.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 4.5 + 1 + 3, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1ygy.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25 + 4.5 + 1 - 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picJiki1_3.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picJiki1_3.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)), New System.Drawing.Rectangle(New System.Drawing.Point(25 + 50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1ygy.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 4.5 + 1 + 3, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1ygy.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25 + 4.5 + 1 - 4, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 48), New System.Drawing.Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picJiki1_3.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picJiki1_3.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5), New System.Drawing.Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)), New System.Drawing.Rectangle(New System.Drawing.Point(25 + 50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(25, 60)), System.Drawing.GraphicsUnit.Pixel)
 					'１上のの場合、キャラの移動表示
 				Else
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1ygy.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 - 11, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picMyshot1ygy.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 + 11 + 1, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picJiki1_3.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New System.Drawing.Size(50, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(50, 60)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1ygy.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 - 11, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picMyshot1ygy.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px + 17 + 11 + 1, ch_Jiki1_1_Py + 48), New System.Drawing.Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 8), New System.Drawing.Size(16, 8)), System.Drawing.GraphicsUnit.Pixel)
+					g.DrawImage(picJiki1_3.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py - 5), New System.Drawing.Size(50, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(50 * ch_Jiki1_1_Acn, 0), New System.Drawing.Size(50, 60)), System.Drawing.GraphicsUnit.Pixel)
 				End If 
 			End If 
 			'**無敵モード**
@@ -153,7 +154,7 @@ Partial Public Class Form1
 										' by half that size, so it is centred on the slot's x and
 										' y. The source x values are 80, 160, 240 and 400.
 										If ch_Jiki1 >= 0 And ch_Jiki1 <= 15 Then
-											System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 10), New System.Drawing.Size(20, 20)), New System.Drawing.Rectangle(New System.Drawing.Point(80, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
+											g.DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 10), New System.Drawing.Size(20, 20)), New System.Drawing.Rectangle(New System.Drawing.Point(80, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
 										End If 
 										
 										If ch_Jiki1 >= 16 And ch_Jiki1 <= 31 Then
@@ -161,7 +162,7 @@ Partial Public Class Form1
 											' (160), so changing the slot count also moves this
 											' cell. The same holds for the 40 px tier further
 											' down.
-											System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 20), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
+											g.DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 20), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
 										End If 
 										
 										' The upper bounds of this tier and the next two come from
@@ -170,29 +171,29 @@ Partial Public Class Form1
 										' ch_Jiki1_1_Shot1_1_5Wt1_1_MAX (79). Changing those
 										' constants changes which slots draw at which size.
 										If ch_Jiki1 >= 32 And ch_Jiki1 <= ch_Jiki1_1_Shot1_1_3Wt1_1_MAX Then
-											System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 30), New System.Drawing.Size(60, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(240, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
+											g.DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 30), New System.Drawing.Size(60, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(240, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
 										End If 
 										
 										If ch_Jiki1 >= 48 And ch_Jiki1 <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
-											System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 40), New System.Drawing.Size(80, 80)), New System.Drawing.Rectangle(New System.Drawing.Point(400, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
+											g.DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 40), New System.Drawing.Size(80, 80)), New System.Drawing.Rectangle(New System.Drawing.Point(400, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
 										End If 
 										
 										' From slot 65 onward the four sizes repeat in a second
 										' cycle.
 										If ch_Jiki1 >= 65 And ch_Jiki1 <= ch_Jiki1_1_Shot1_1_5Wt1_1_MAX Then
-											System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 10), New System.Drawing.Size(20, 20)), New System.Drawing.Rectangle(New System.Drawing.Point(80, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
+											g.DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 10), New System.Drawing.Size(20, 20)), New System.Drawing.Rectangle(New System.Drawing.Point(80, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
 										End If 
 										
 										If ch_Jiki1 >= 80 And ch_Jiki1 <= 96 Then
-											System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 20), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
+											g.DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 20), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
 										End If 
 										
 										If ch_Jiki1 >= 98 And ch_Jiki1 <= 129 Then
-											System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 30), New System.Drawing.Size(60, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(240, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
+											g.DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 30), New System.Drawing.Size(60, 60)), New System.Drawing.Rectangle(New System.Drawing.Point(240, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
 										End If 
 										
 										If ch_Jiki1 >= 130 And ch_Jiki1 <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
-											System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 40), New System.Drawing.Size(80, 80)), New System.Drawing.Rectangle(New System.Drawing.Point(400, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
+											g.DrawImage(picZbak5bb.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1) - 40), New System.Drawing.Size(80, 80)), New System.Drawing.Rectangle(New System.Drawing.Point(400, 0), New System.Drawing.Size(80, 80)), System.Drawing.GraphicsUnit.Pixel)
 										End If 
 									End If 
 								End If 
@@ -224,5 +225,6 @@ Partial Public Class Form1
 			End If 
 		End If 
 		
+		g.Dispose()
 	End Sub
 End Class

@@ -11,6 +11,7 @@ Partial Public Class Form1
         Dim V_Last() As Integer = {6, 10, 14, 19, 23, 27, 30, 33, 36, 39, 42, 45, 54}
         Dim V_Boss() As PictureBox = {picEne1_1_0, picEne2_1_0, picEne3_1_0, picEne4_1_0, picEne5_1_0, picEne6_1_0, picEne7_1_0}
         Dim i, k As Integer
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_Back_No >= 1 And m_Back_No <= 8 Then
             For i = 0 To 55
@@ -21,10 +22,10 @@ Partial Public Class Form1
                             Do While i > V_Last(k)
                                 k += 1
                             Loop
-                            Graphics.FromImage(CanvasWork).DrawImage(V_Pic(k).Image, ch_Teki1_1_Px(i), ch_Teki1_1_Py(i), 30, 30)
+                            g.DrawImage(V_Pic(k).Image, ch_Teki1_1_Px(i), ch_Teki1_1_Py(i), 30, 30)
                         ElseIf m_Back_No <= 7 Then
                             ' The boss covers the points its bullets and lasers start from.
-                            Graphics.FromImage(CanvasWork).DrawImage(V_Boss(m_Back_No - 1).Image, ch_Teki1_1_Px(i) + 15 - 230, ch_Teki1_1_Py(i) + 15 - 150, 460, 300)
+                            g.DrawImage(V_Boss(m_Back_No - 1).Image, ch_Teki1_1_Px(i) + 15 - 230, ch_Teki1_1_Py(i) + 15 - 150, 460, 300)
                         End If
                     End If
                     ' The same countdown as DisplayTekiHou: the enemy holds still while the sparks,
@@ -48,6 +49,7 @@ Partial Public Class Form1
                 End If
             Next
         End If
+        g.Dispose()
     End Sub
 
     ''' <summary>
@@ -97,6 +99,7 @@ Partial Public Class Form1
         DisplayTeki1_1_55_Laser1_6(V_Graphics, ch_Teki1_1_E55_B_Laser1_6_3_Active, ch_Teki1_1_E55_B_Laser1_6_3_acnt, ch_Teki1_1_E55_B_Laser1_6_3_acnt2, ch_Teki1_1_E55_B_Laser1_6_3_Px, ch_Teki1_1_E55_B_Laser1_6_3_Py, picLaser1_0_1, picLaser1_0_2)
         DisplayTeki1_1_55_Laser1_6(V_Graphics, ch_Teki1_1_E55_B_Laser1_6_4_Active, ch_Teki1_1_E55_B_Laser1_6_4_acnt, ch_Teki1_1_E55_B_Laser1_6_4_acnt2, ch_Teki1_1_E55_B_Laser1_6_4_Px, ch_Teki1_1_E55_B_Laser1_6_4_Py, picLaser2_0_1, picLaser2_0_2)
         DisplayTeki1_1_55_Laser1_6(V_Graphics, ch_Teki1_1_E55_B_Laser1_6_5_Active, ch_Teki1_1_E55_B_Laser1_6_5_acnt, ch_Teki1_1_E55_B_Laser1_6_5_acnt2, ch_Teki1_1_E55_B_Laser1_6_5_Px, ch_Teki1_1_E55_B_Laser1_6_5_Py, picLaser3_0_1, picLaser4_0_1)
+        V_Graphics.Dispose()
     End Sub
 
     Sub DisplayTekiVal(ByVal V_Graphics As Graphics, ByVal V_Pic As PictureBox, ByVal V_x(,) As Integer, ByVal V_y(,) As Integer, ByVal V_active(,) As Integer)

@@ -10,6 +10,7 @@ Partial Public Class Form1
 
     '55雑魚１
     Sub DisplayTeki1_1_55_Laser(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         'CanvasWork描画
 
@@ -64,7 +65,7 @@ Partial Public Class Form1
                         ' this width and the current height, whatever the image's own size. The
                         ' width is ch_Teki1_1_55_Bakuhatuen1_1_0_MAX less 6 per unit of
                         ' ch_Teki1_1_BonBon_Cnt(51), and equals that value when the count is 0.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     ' Each frame test pairs k with k + 12, so the 24-step run draws the same
                     ' 12-frame sequence twice.
@@ -73,7 +74,7 @@ Partial Public Class Form1
                         ' ch_Teki1_1_BonBon_Cnt(51). At c = 0 it spans Px+20 to Px+108, centred on
                         ' Px+64. At c = 10 it is 48 wide, Px+20 to Px+68. The width stays positive
                         ' only while c is below 22.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 14 Then
                         ' Narrowest frame, 40 right of Px and 48 − 2c wide. At c = 0 it covers
@@ -83,13 +84,13 @@ Partial Public Class Form1
                         ' frame. The width stays positive only while c is below 24. c is read on
                         ' every draw, so a change to ch_Teki1_1_BonBon_Cnt(51) mid-run resizes the
                         ' beam on the next call.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 15 Then
                         ' Frames 3 and 15 go back to the middle width, giving a pulse of wide,
                         ' middle, narrow, middle every 4 calls. Frames 4 to 7 and 8 to 11 repeat
                         ' exactly this pattern under their own labels.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 16 Then
@@ -97,31 +98,31 @@ Partial Public Class Form1
                         ' numbers differ. A change to one widest-frame call has to be copied to
                         ' frames 4, 8, 16 and 20, and likewise in every ship and background
                         ' branch.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 23 Then
                         ' Frames 11 and 23 close the four-step pulse on the middle width. The next
                         ' frame starts the pattern again at the widest sprite.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                 End If
                 ' On backgrounds 1 and 3, ship 2 draws picLaser4_0_0, the same image it gets on 4
@@ -129,84 +130,84 @@ Partial Public Class Form1
                 ' differs.
                 If m_Jiki_No = 2 Then
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                 End If
                 ' Ship 3 draws picLaser2_0_0 on backgrounds 1, 3, 4 and 5 alike. It also draws it
                 ' for beams 6_0 and 6_1 on backgrounds 6 and 7.
                 If m_Jiki_No = 3 Then
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                 End If
             End If
@@ -218,124 +219,124 @@ Partial Public Class Form1
                 ' Ship 1 also draws picLaser3_0_0 for beams 6_0 and 6_1 on backgrounds 6 and 7.
                 If m_Jiki_No = 1 Then
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                 End If
                 ' Ship 2 keeps picLaser4_0_0, unchanged from backgrounds 1 and 3.
                 If m_Jiki_No = 2 Then
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                 End If
                 ' Ship 3 keeps picLaser2_0_0, unchanged from backgrounds 1 and 3.
                 If m_Jiki_No = 3 Then
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                 End If
             End If
@@ -350,48 +351,48 @@ Partial Public Class Form1
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 12 Then
                         ' The three background-2 widths lose 6, 4 and 2 pixels per unit of c. They
                         ' stay positive while c is at most 42, 53 and 87 respectively.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 13 Then
                         ' 216 − 4c at Px+20. At c = 0 it spans Px+20 to Px+236; at c = 10 it is
                         ' 176 wide.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 14 Then
                         ' 176 − 2c at Px+40. At c = 10 this gives 156, spanning Px+40 to Px+196.
                         ' That is the same right edge as the middle frame (176 wide from Px+20)
                         ' and the widest frame (196 wide from Px). At c = 0 the right edges
                         ' instead step by 20: Px+256, Px+236 and Px+216.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                 End If
                 ' On background 2, ship 2 draws picLaser3_0_2, while on backgrounds 1, 3, 4 and 5
@@ -399,42 +400,42 @@ Partial Public Class Form1
                 If m_Jiki_No = 2 Then
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                 End If
                 ' On background 2, ship 3 draws picLaser4_0_2, while elsewhere it draws
@@ -443,42 +444,42 @@ Partial Public Class Form1
                 If m_Jiki_No = 3 Then
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px, ch_Teki1_1_E55_B_Laser1_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 40, ch_Teki1_1_E55_B_Laser1_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_1_Px + 20, ch_Teki1_1_E55_B_Laser1_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_1_acnt)
                     End If
                 End If
             End If
@@ -516,119 +517,119 @@ Partial Public Class Form1
                         ' On backgrounds 6 and 7 the widest frame reads the same
                         ' ch_Teki1_1_55_Bakuhatuen1_1_0_MAX as beam 1_1, so that value widens all
                         ' three beams together.
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                 End If
                 ' On backgrounds 6 and 7, ship 2 draws picLaser4_0_0, the same image it uses for
                 ' beam 1_1 on 1, 3, 4 and 5.
                 If m_Jiki_No = 2 Then
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                 End If
                 ' On backgrounds 6 and 7, ship 3 draws picLaser2_0_0.
                 If m_Jiki_No = 3 Then
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                 End If
             End If
@@ -640,126 +641,126 @@ Partial Public Class Form1
                 If m_Jiki_No = 1 Then
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                 End If
                 ' Ship 2 on background 2 draws picLaser3_0_2, as it does for beam 1_1.
                 If m_Jiki_No = 2 Then
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                 End If
                 ' Ship 3 on background 2 draws picLaser4_0_2, as it does for beam 1_1.
                 If m_Jiki_No = 3 Then
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px, ch_Teki1_1_E55_B_Laser1_6_0_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 40, ch_Teki1_1_E55_B_Laser1_6_0_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_0_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_0_Px + 20, ch_Teki1_1_E55_B_Laser1_6_0_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_0_acnt)
                     End If
                 End If
             End If
@@ -786,120 +787,120 @@ Partial Public Class Form1
                 If m_Jiki_No = 1 Then
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                 End If
                 ' Ship 2 draws picLaser4_0_0, as for beam 6_0.
                 If m_Jiki_No = 2 Then
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                 End If
                 ' Ship 3 draws picLaser2_0_0, as for beam 6_0.
                 If m_Jiki_No = 3 Then
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, ch_Teki1_1_55_Bakuhatuen1_1_0_MAX - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 48 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser2_0_0.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 88 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                 End If
             End If
@@ -910,131 +911,132 @@ Partial Public Class Form1
                 If m_Jiki_No = 1 Then
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser0_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                 End If
                 ' Ship 2 on background 2 draws picLaser3_0_2, matching beams 1_1 and 6_0.
                 If m_Jiki_No = 2 Then
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser3_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                 End If
                 ' Ship 3 on background 2 draws picLaser4_0_2, matching beams 1_1 and 6_0.
                 If m_Jiki_No = 3 Then
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 0 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 12 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 1 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 13 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 2 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 14 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 3 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 15 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     '右シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 4 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 16 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 5 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 17 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 6 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 18 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 7 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 19 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     '左シフト
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 8 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 20 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px, ch_Teki1_1_E55_B_Laser1_6_1_Py, 256 - 6 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 9 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 21 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 10 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 22 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 40, ch_Teki1_1_E55_B_Laser1_6_1_Py, 176 - 2 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                     If ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 11 Or ch_Teki1_1_E55_B_Laser1_6_1_acnt2 = 23 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
+                        g.DrawImage(picLaser4_0_2.Image, ch_Teki1_1_E55_B_Laser1_6_1_Px + 20, ch_Teki1_1_E55_B_Laser1_6_1_Py, 216 - 4 * ch_Teki1_1_BonBon_Cnt(51), ch_Teki1_1_E55_B_Laser1_6_1_acnt)
                     End If
                 End If
             End If
         End If
 
+        g.Dispose()
     End Sub
 
 #End Region

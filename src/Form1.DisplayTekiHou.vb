@@ -11,6 +11,7 @@ Partial Public Class Form1
         ' drawing. A frame is therefore drawn with this frame's values, and a second call in the
         ' same frame would double the animation speed.
         Dim i As Integer
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         ' Any stage number outside 1 to 8 draws and updates nothing.
         If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No = 5 Or m_Back_No = 6 Or m_Back_No = 7 Or m_Back_No = 8 Then
@@ -198,8 +199,8 @@ Partial Public Class Form1
                                     ' (Px+15, Py+15).
                                     loMx1.RotateAt(ch_Teki1_1_Rot1_2(i), New Point(ch_Teki1_1_Px(i) + 15, ch_Teki1_1_Py(i) + 15))
                                     ' The transform is set only on this Graphics. The upright
-                                    ' draws below each use a new Graphics from FromImage, which
-                                    ' starts with no transform.
+                                    ' draws below use the method's own Graphics, which has no
+                                    ' transform.
                                     Dim gr As Graphics = Graphics.FromImage(CanvasWork)
 
                                     gr.Transform = loMx1
@@ -227,14 +228,14 @@ Partial Public Class Form1
                                     ' This is the same layout as the turning branch, drawn
                                     ' upright.
                                     If m_Back_No = 1 Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                     End If
                                     If m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 60), New Size(30, 60)), GraphicsUnit.Pixel)
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 60), New Size(30, 60)), GraphicsUnit.Pixel)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 60), New Size(30, 60)), GraphicsUnit.Pixel)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 60), New Size(30, 60)), GraphicsUnit.Pixel)
                                     End If
 
                                 End If
@@ -243,11 +244,11 @@ Partial Public Class Form1
 
                             ' Stage 2 uses the Obj0_3 images and never turns, whatever Py is.
                             If m_Back_No = 2 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
-                                Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 60), New Size(30, 60)), GraphicsUnit.Pixel)
-                                Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 60), New Size(30, 60)), GraphicsUnit.Pixel)
+                                g.DrawImage(picBack0_1_0_Obj0_3_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
+                                g.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                                g.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                                g.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 60), New Size(30, 60)), GraphicsUnit.Pixel)
+                                g.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 60), New Size(30, 60)), GraphicsUnit.Pixel)
                             End If
 
                             ' Stages 4, 6 and 8 draw the Obj0_3 body and quarters with the same
@@ -273,11 +274,11 @@ Partial Public Class Form1
                                     gr.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 60), New Size(30, 60)), GraphicsUnit.Pixel)
                                     gr.Dispose()
                                 Else
-                                    Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
-                                    Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 60), New Size(30, 60)), GraphicsUnit.Pixel)
-                                    Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 60), New Size(30, 60)), GraphicsUnit.Pixel)
+                                    g.DrawImage(picBack0_1_0_Obj0_3_1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
+                                    g.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                                    g.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45) - ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 0), New Size(30, 60)), GraphicsUnit.Pixel)
+                                    g.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 - ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(0, 60), New Size(30, 60)), GraphicsUnit.Pixel)
+                                    g.DrawImage(picBack0_1_0_Obj0_3_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), (ch_Teki1_1_Py(i) - 45 + 60) + ch_Teki1_1_Rt1_3(i)), New Size(30, 60)), New Rectangle(New Point(30, 60), New Size(30, 60)), GraphicsUnit.Pixel)
                                 End If
                             End If
 
@@ -347,10 +348,10 @@ Partial Public Class Form1
                                     ' Outside the band only the barrel is drawn, upright, with
                                     ' none of the copies.
                                     If i >= 126 And i <= 130 Or i >= 136 And i <= 140 Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
                                     End If
                                     If i >= 146 And i <= 150 Or i >= 156 And i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
                                     End If
                                 End If
                             End If
@@ -452,10 +453,10 @@ Partial Public Class Form1
                                     ' Outside the band only the barrel is drawn, upright, with
                                     ' none of the copies.
                                     If i >= 126 And i <= 130 Or i >= 136 And i <= 140 Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
                                     End If
                                     If i >= 146 And i <= 150 Or i >= 156 And i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
-                                        Graphics.FromImage(CanvasWork).DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
+                                        g.DrawImage(picBack0_1_0_Obj0_2_2_Hou0_1.Image, ch_Teki1_1_Px(i) - 45, ch_Teki1_1_Py(i) - 45, 120, 120)
                                     End If
                                 End If
                             End If
@@ -500,6 +501,7 @@ Partial Public Class Form1
                 End If
             Next
         End If
+        g.Dispose()
     End Sub
 
 

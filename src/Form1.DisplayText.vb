@@ -10,10 +10,12 @@ Partial Public Class Form1
     ''' m_GameTime, m_Back_No, m_Jiki_No, m_Gage_On and the counters read below. The only state this
     ''' method changes is the staff roll position: it is reset at frame 199 and moves 2 px up per
     ''' frame from 600 to 2500. Blocks run top to bottom, and each later draw lies over the earlier
-    ''' ones, so moving a block changes which overlay ends up on top. Every draw opens its own
-    ''' Graphics from the bitmap. A transform set on one of them never reaches the next.
+    ''' ones, so moving a block changes which overlay ends up on top. The plain draws share one
+    ''' Graphics, which nothing transforms; each rotated or zoomed draw opens its own in a With
+    ''' block, so a transform set there never reaches the next draw.
     ''' </summary>
     Public Sub DisplayText(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         '********** STAFF ROLL           ***********
         If m_Back_No = 7 Then
@@ -51,135 +53,135 @@ Partial Public Class Form1
                         ' picture each draw fresh offsets in x and y, so they shake independently
                         ' of each other.
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Family, Brsh, dp)
+                        g.DrawString("STAFF ROLL", Family, Brsh, dp)
                         ' The 550 by 240 source is drawn 1:1 from x 0, starting 120 px above the
                         ' text origin, so the text's top edge lies on the picture's vertical
                         ' middle. It is drawn after the text, so it lies over it.
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("STAFF ROLL", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 240 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 240 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   T. Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 240 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Programing   T. Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 240 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 240)
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   T. Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Programing   T. Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -240 And ch_StaffRoll1_1_Py <= 0 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 480 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 480 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 480 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -240 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 720 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 720 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 720 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 720)
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -720 And ch_StaffRoll1_1_Py <= -480 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 960 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 960 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 960 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -720 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1200 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Zalnetor", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1200 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Text  Zalnetor", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1200 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1200)
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Zalnetor", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Text  Zalnetor", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1200 And ch_StaffRoll1_1_Py <= -960 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1440 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Layer Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1440 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Test Play   Layer Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1440 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Layer Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Test Play   Layer Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1200 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1680 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1680 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1680 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1680)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1680 And ch_StaffRoll1_1_Py <= -1440 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1920 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1920 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1920 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1920 And ch_StaffRoll1_1_Py <= -1680 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2160 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2160 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2160 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2160)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -2160 And ch_StaffRoll1_1_Py <= -1920 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2400 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2400 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2400 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2400)
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -2400 And ch_StaffRoll1_1_Py <= -2160 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2640 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2640 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2640 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2640)
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -2640 And ch_StaffRoll1_1_Py <= -2400 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2880 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2880 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2880 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2880)
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                 End If
                 If m_Jiki_No = 2 Then
@@ -188,132 +190,132 @@ Partial Public Class Form1
                     Dim Brsh As SolidBrush = New SolidBrush(Color.OrangeRed)
                     If ch_StaffRoll1_1_Py >= 240 And ch_StaffRoll1_1_Py <= 480 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("STAFF ROLL", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("STAFF ROLL", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 240 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 240 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   T. Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 240 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Programing   T. Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 240 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 240)
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   T. Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Programing   T. Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -240 And ch_StaffRoll1_1_Py <= 0 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 480 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 480 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 480 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -240 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 720 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 720 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 720 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 720)
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -720 And ch_StaffRoll1_1_Py <= -480 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 960 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 960 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 960 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -720 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1200 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Zalnetor", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1200 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Text  Zalnetor", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1200 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1200)
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Zalnetor", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Text  Zalnetor", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1200 And ch_StaffRoll1_1_Py <= -960 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1440 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Layer Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1440 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Test Play   Layer Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1440 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Layer Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Test Play   Layer Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1200 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1680 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1680 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1680 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1680)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1680 And ch_StaffRoll1_1_Py <= -1440 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1920 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1920 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1920 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1920 And ch_StaffRoll1_1_Py <= -1680 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2160 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2160 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2160 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2160)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -2160 And ch_StaffRoll1_1_Py <= -1920 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2400 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2400 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2400 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2400)
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -2400 And ch_StaffRoll1_1_Py <= -2160 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2640 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2640 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2640 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2640)
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -2640 And ch_StaffRoll1_1_Py <= -2400 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2880 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2880 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2880 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2880)
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                 End If
                 If m_Jiki_No = 3 Then
@@ -322,132 +324,132 @@ Partial Public Class Form1
                     Dim Brsh As SolidBrush = New SolidBrush(Color.Cyan)
                     If ch_StaffRoll1_1_Py >= 240 And ch_StaffRoll1_1_Py <= 480 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("STAFF ROLL", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("STAFF ROLL", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 240 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 240 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   T. Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 240 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Programing   T. Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 240 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 240)
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   T. Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Programing   T. Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -240 And ch_StaffRoll1_1_Py <= 0 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 480 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 480 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 480 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        Graphics.FromImage(CanvasWork).DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("CG   Weltevik Norsatix", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -240 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 720 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 720 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 720 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 720)
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("BGM  Weltevika Mute", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -720 And ch_StaffRoll1_1_Py <= -480 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 960 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 960 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 960 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Produce  Welteviknn Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -720 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1200 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Zalnetor", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1200 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Text  Zalnetor", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1200 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1200)
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Zalnetor", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Text  Zalnetor", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1200 And ch_StaffRoll1_1_Py <= -960 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1440 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Layer Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1440 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Test Play   Layer Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1440 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Layer Ray", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Test Play   Layer Ray", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1200 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1680 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1680 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1680 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1680)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN GAME WORLD", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1680 And ch_StaffRoll1_1_Py <= -1440 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1920 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1920 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 1920 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  FENNEFEN STG COM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -1920 And ch_StaffRoll1_1_Py <= -1680 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2160 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2160 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2160 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2160)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Hp  ONLINE LAYER RAY RHYTHM", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -2160 And ch_StaffRoll1_1_Py <= -1920 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2400 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2400 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2400 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2400)
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Blog  FENNEFEN BLOG", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -2400 And ch_StaffRoll1_1_Py <= -2160 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2640 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2640 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2640 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2640)
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("Ci-en  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If ch_StaffRoll1_1_Py >= -2640 And ch_StaffRoll1_1_Py <= -2400 Then
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px + rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2880 + rnd.Next(10) - rnd.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2880 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(rnd.Next(10) - rnd.Next(10), ch_StaffRoll1_1_Py + 2880 - (120) + rnd.Next(10) - rnd.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim dp As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2880)
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
-                        Graphics.FromImage(CanvasWork).DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        g.DrawString("(c)2022  FENNEFEN", Family, Brsh, dp)
+                        g.DrawImage(picStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - (120)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                 End If
 
@@ -465,28 +467,28 @@ Partial Public Class Form1
                 Dim P_Jiki = New Pen(Color.Cyan, 2)
                 ' Both rings share the center (70, 80): 15 + 110/2 and 20 + 100/2 across, 25 + 55
                 ' and 30 + 50 down. The needle below starts from that same point.
-                Graphics.FromImage(CanvasWork).DrawEllipse(P_Jiki, 15, 25, 110, 110)
-                Graphics.FromImage(CanvasWork).DrawEllipse(P_Jiki, 20, 30, 100, 100)
+                g.DrawEllipse(P_Jiki, 15, 25, 110, 110)
+                g.DrawEllipse(P_Jiki, 20, 30, 100, 100)
                 ' The needle angle starts at 270 degrees. With screen y growing downward, that
                 ' points straight up from the dial center (70, 80). It then turns 18 degrees
                 ' clockwise per count of ch_Jiki1_1_BonBon_Cnt, so 20 counts make one full turn.
                 ' Example: a count of 5 gives 270 + 90 = 360 degrees, putting the tip at (120,
                 ' 80), pointing right. The length 50 equals the inner ring's radius, so the tip
                 ' touches that ring.
-                Graphics.FromImage(CanvasWork).DrawLine(P_Jiki, 70, 80, CSng(70 + 50 * Math.Cos((180 + 90) * Math.PI / 180 + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)), CSng(80 + 50 * Math.Sin((180 + 90) * Math.PI / 180 + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)))
+                g.DrawLine(P_Jiki, 70, 80, CSng(70 + 50 * Math.Cos((180 + 90) * Math.PI / 180 + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)), CSng(80 + 50 * Math.Sin((180 + 90) * Math.PI / 180 + 18 * ch_Jiki1_1_BonBon_Cnt * Math.PI / 180)))
                 Dim Family As Font = New Font("Geneva", 12, FontStyle.Bold)
                 Dim Brsh As SolidBrush = New SolidBrush(Color.Cyan)
                 Dim dp As Point = New Point(130, 50)
-                Graphics.FromImage(CanvasWork).DrawString("JIKI LIFE", Family, Brsh, dp)
+                g.DrawString("JIKI LIFE", Family, Brsh, dp)
                 Dim P0 = New Pen(Color.Blue, 16)
                 ' The blue track is drawn first at full length, so the cyan bar drawn over it
                 ' shows how much is left.
-                Graphics.FromImage(CanvasWork).DrawLine(P0, 130, 80, 130 + 120, 80)
+                g.DrawLine(P0, 130, 80, 130 + 120, 80)
                 Dim P2 = New Pen(Color.Cyan, 16)
                 ' The cyan bar loses 1.5 px per count from the right end of the 120 px track,
                 ' which runs from 130 to 250. Example: a count of 20 ends it at 220, leaving 90
                 ' px. At 80 the bar has zero length, and above 80 its end lies left of its start.
-                Graphics.FromImage(CanvasWork).DrawLine(P2, 130, 80, CSng(250 - 1.5 * ch_Jiki1_1_BonBon_Cnt), 80)
+                g.DrawLine(P2, 130, 80, CSng(250 - 1.5 * ch_Jiki1_1_BonBon_Cnt), 80)
 
                 'Jiki Bullet
                 If ch_Jiki1_1_Py + 60 <= B480 - 70 Then
@@ -495,38 +497,38 @@ Partial Public Class Form1
                     Dim dp1_3 As Point = New Point(19, B480 - 70)
                     ' Str puts a leading space before a non-negative number, so the label reads
                     ' "SHOT :  12" with two spaces before the digits.
-                    Graphics.FromImage(CanvasWork).DrawString("SHOT : " + Str(ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), Family1_3, Brsh1_3, dp1_3)
+                    g.DrawString("SHOT : " + Str(ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), Family1_3, Brsh1_3, dp1_3)
                     Dim P1_3_0 = New Pen(Color.Red, 16)
-                    Graphics.FromImage(CanvasWork).DrawLine(P1_3_0, 19, B480 - 40, 19 + 156, B480 - 40)
+                    g.DrawLine(P1_3_0, 19, B480 - 40, 19 + 156, B480 - 40)
                     Dim P1_3_2 = New Pen(Color.Yellow, 16)
                     ' The fill is 5 px per unit on a 156 px red track, so 31 units give 155 px.
                     ' Larger values run past the track's right end.
-                    Graphics.FromImage(CanvasWork).DrawLine(P1_3_2, 19, B480 - 40, 19 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), B480 - 40)
+                    g.DrawLine(P1_3_2, 19, B480 - 40, 19 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St), B480 - 40)
 
                     Dim Family2_3 As Font = New Font("Geneva", 10, FontStyle.Bold)
                     Dim Brsh2_3 As SolidBrush = New SolidBrush(Color.Yellow)
                     Dim dp2_3 As Point = New Point(189, B480 - 70)
                     ' The label shows the same count that turns the dial needle above.
-                    Graphics.FromImage(CanvasWork).DrawString("BladeCircle : " + Str(ch_Jiki1_1_BonBon_Cnt), Family2_3, Brsh2_3, dp2_3)
+                    g.DrawString("BladeCircle : " + Str(ch_Jiki1_1_BonBon_Cnt), Family2_3, Brsh2_3, dp2_3)
                     Dim P2_3_0 = New Pen(Color.Magenta, 16)
-                    Graphics.FromImage(CanvasWork).DrawLine(P2_3_0, 189, B480 - 40, 189 + 120, B480 - 40)
+                    g.DrawLine(P2_3_0, 189, B480 - 40, 189 + 120, B480 - 40)
                     Dim P2_3_2 = New Pen(Color.Yellow, 16)
                     ' The yellow fill rises 12 px per count for counts 0 to 10 and falls back for
                     ' 11 to 20. Counts 10 and 11 both give the full 120 px, to x 309, and count 20
                     ' gives 12 px. Counts outside 0 to 20 leave only the magenta track visible.
                     If ch_Jiki1_1_BonBon_Cnt >= 0 And ch_Jiki1_1_BonBon_Cnt <= 10 Then
-                        Graphics.FromImage(CanvasWork).DrawLine(P2_3_2, 189, B480 - 40, 189 + 12 * ch_Jiki1_1_BonBon_Cnt, B480 - 40)
+                        g.DrawLine(P2_3_2, 189, B480 - 40, 189 + 12 * ch_Jiki1_1_BonBon_Cnt, B480 - 40)
                     End If
                     If ch_Jiki1_1_BonBon_Cnt >= 11 And ch_Jiki1_1_BonBon_Cnt <= 20 Then
-                        Graphics.FromImage(CanvasWork).DrawLine(P2_3_2, 189, B480 - 40, 309 - 12 * (ch_Jiki1_1_BonBon_Cnt - 11), B480 - 40)
+                        g.DrawLine(P2_3_2, 189, B480 - 40, 309 - 12 * (ch_Jiki1_1_BonBon_Cnt - 11), B480 - 40)
                     End If
 
                     Dim Family3_3 As Font = New Font("Geneva", 10, FontStyle.Bold)
                     Dim Brsh3_3 As SolidBrush = New SolidBrush(Color.Yellow)
                     Dim dp3_3 As Point = New Point(339, B480 - 70)
-                    Graphics.FromImage(CanvasWork).DrawString("T_LASER : " + Str(ch_Jiki1_1_BonBon_Cnt), Family3_3, Brsh3_3, dp3_3)
+                    g.DrawString("T_LASER : " + Str(ch_Jiki1_1_BonBon_Cnt), Family3_3, Brsh3_3, dp3_3)
                     Dim P3_3_0 = New Pen(Color.Blue, 16)
-                    Graphics.FromImage(CanvasWork).DrawLine(P3_3_0, 339, B480 - 40, 339 + 120, B480 - 40)
+                    g.DrawLine(P3_3_0, 339, B480 - 40, 339 + 120, B480 - 40)
                     Dim P3_3_2 = New Pen(Color.Yellow, 16)
 
                     Dim Cnt As Integer
@@ -541,7 +543,7 @@ Partial Public Class Form1
                 Dim P0_0_0 = New Pen(Color.Red, 24)
                 ' The red track starts 10 px left of the magenta bars below (B270 - 221 against
                 ' B270 - 211). Its length is ch_Teki1_1_Mem_MAX px.
-                Graphics.FromImage(CanvasWork).DrawLine(P0_0_0, B270 - 10 - 211, 80, B270 - 10 - 211 + ch_Teki1_1_Mem_MAX, 80)
+                g.DrawLine(P0_0_0, B270 - 10 - 211, 80, B270 - 10 - 211 + ch_Teki1_1_Mem_MAX, 80)
 
                 Dim P2_0_0 = New Pen(Color.Magenta, 16)
                 Dim Tee As Integer
@@ -550,15 +552,15 @@ Partial Public Class Form1
                 ' the bars overlap and the longest one is what shows. The label is redrawn at the
                 ' same spot on each pass.
                 For Tee = 0 To ch_Teki1_1_MAX
-                    Graphics.FromImage(CanvasWork).DrawString("BAKUHATU", Family0_0_0, Brsh0_0_0, dp0_0_0)
+                    g.DrawString("BAKUHATU", Family0_0_0, Brsh0_0_0, dp0_0_0)
                     ' An entry whose count is outside 0 to 20 adds no bar.
                     If ch_Teki1_1_BonBon_Cnt(Tee) >= 0 And ch_Teki1_1_BonBon_Cnt(Tee) <= 10 Then
                         ' 18 px per count, reaching 180 at count 10. Counts 11 to 20 fall from 180
                         ' back to 18. Example: a count of 15 gives 180 - 18 * 4 = 108 px.
-                        Graphics.FromImage(CanvasWork).DrawLine(P2_0_0, B270 - 211, 80, B270 - 211 + 18 * ch_Teki1_1_BonBon_Cnt(Tee), 80)
+                        g.DrawLine(P2_0_0, B270 - 211, 80, B270 - 211 + 18 * ch_Teki1_1_BonBon_Cnt(Tee), 80)
                     End If
                     If ch_Teki1_1_BonBon_Cnt(Tee) >= 11 And ch_Teki1_1_BonBon_Cnt(Tee) <= 20 Then
-                        Graphics.FromImage(CanvasWork).DrawLine(P2_0_0, B270 - 211, 80, B270 - 211 + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(Tee) - 11), 80)
+                        g.DrawLine(P2_0_0, B270 - 211, 80, B270 - 211 + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(Tee) - 11), 80)
                     End If
                 Next
             End If
@@ -576,10 +578,10 @@ Partial Public Class Form1
             ' from frame 230. With Option Strict Off, these Double results become Integer
             ' implicitly, rounded to the nearest whole number with halves going to the even one,
             ' so 13.75 * 2 = 27.5 becomes 28.
-            Graphics.FromImage(CanvasWork).DrawImage(picStart1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 275 - (550 / 40) * (m_GameTime - 210), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 210)), New Size((550 / 20) * (m_GameTime - 210), (240 / 20) * (m_GameTime - 210))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picStart1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 275 - (550 / 40) * (m_GameTime - 210), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 210)), New Size((550 / 20) * (m_GameTime - 210), (240 / 20) * (m_GameTime - 210))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
         If 230 <= m_GameTime And m_GameTime <= 269 Then
-            Graphics.FromImage(CanvasWork).DrawImage(picStart1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picStart1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
         If 270 <= m_GameTime And m_GameTime <= 370 Then
             Dim mat As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -594,16 +596,17 @@ Partial Public Class Form1
                 ' every later draw in the method starts unrotated.
                 .Transform = mat
                 .DrawImage(picStart1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
         If 371 <= m_GameTime And m_GameTime <= 410 Then
-            Graphics.FromImage(CanvasWork).DrawImage(picStart1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picStart1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
         If 411 <= m_GameTime And m_GameTime <= 430 Then
             ' Mirror of the grow phase with t = m_GameTime - 411. The corner moves in by 13.75t
             ' and 6t while the size drops by 27.5t and 12t, so the center stays fixed. The last
             ' drawn frame, 430, is t = 19, about 28 by 12 after rounding.
-            Graphics.FromImage(CanvasWork).DrawImage(picStart1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + (550 / 40) * (m_GameTime - 411), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 411)), New Size(550 - (550 / 20) * (m_GameTime - 411), 240 - (240 / 20) * (m_GameTime - 411))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picStart1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + (550 / 40) * (m_GameTime - 411), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 411)), New Size(550 - (550 / 20) * (m_GameTime - 411), 240 - (240 / 20) * (m_GameTime - 411))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
 
 
@@ -616,15 +619,15 @@ Partial Public Class Form1
                 ' always 50. At frame 500 it is 300 wide at x 125, the hold rectangle. The source
                 ' row starts at 50 * (m_Back_No - 1), so stage 7 reads rows 300 to 349 of
                 ' picStageNo1_1.
-                Graphics.FromImage(CanvasWork).DrawImage(picStageNo1_1.Image, New Rectangle(New Point(275 - (150 / 30) * (m_GameTime - 471), 335), New Size((300 / 30) * (m_GameTime - 471), (50 / 1) * (1))), New Rectangle(New Point(0, 50 * (m_Back_No - 1)), New Size(300, 50)), GraphicsUnit.Pixel)
+                g.DrawImage(picStageNo1_1.Image, New Rectangle(New Point(275 - (150 / 30) * (m_GameTime - 471), 335), New Size((300 / 30) * (m_GameTime - 471), (50 / 1) * (1))), New Rectangle(New Point(0, 50 * (m_Back_No - 1)), New Size(300, 50)), GraphicsUnit.Pixel)
             End If
             If 501 <= m_GameTime And m_GameTime <= 570 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picStageNo1_1.Image, New Rectangle(New Point(125, 335), New Size(300, 50)), New Rectangle(New Point(0, 50 * (m_Back_No - 1)), New Size(300, 50)), GraphicsUnit.Pixel)
+                g.DrawImage(picStageNo1_1.Image, New Rectangle(New Point(125, 335), New Size(300, 50)), New Rectangle(New Point(0, 50 * (m_Back_No - 1)), New Size(300, 50)), GraphicsUnit.Pixel)
             End If
             If 571 <= m_GameTime And m_GameTime <= 600 Then
                 ' Mirror of the grow: x moves right 5 per frame while the width drops 10, keeping
                 ' the center at 275. The last drawn frame, 600, is 10 px wide.
-                Graphics.FromImage(CanvasWork).DrawImage(picStageNo1_1.Image, New Rectangle(New Point(125 + (150 / 30) * (m_GameTime - 571), 335), New Size(300 - (300 / 30) * (m_GameTime - 571), (50 / 1) * (1))), New Rectangle(New Point(0, 50 * (m_Back_No - 1)), New Size(300, 50)), GraphicsUnit.Pixel)
+                g.DrawImage(picStageNo1_1.Image, New Rectangle(New Point(125 + (150 / 30) * (m_GameTime - 571), 335), New Size(300 - (300 / 30) * (m_GameTime - 571), (50 / 1) * (1))), New Rectangle(New Point(0, 50 * (m_Back_No - 1)), New Size(300, 50)), GraphicsUnit.Pixel)
             End If
         End If
 
@@ -632,10 +635,10 @@ Partial Public Class Form1
         ' fall inside the staff roll (600 to 2500), and because this draw comes later, the warning
         ' lies over the roll.
         If 2210 <= m_GameTime And m_GameTime <= 2229 Then
-            Graphics.FromImage(CanvasWork).DrawImage(picWarning1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 275 - (550 / 40) * (m_GameTime - 2210), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 2210)), New Size((550 / 20) * (m_GameTime - 2210), (240 / 20) * (m_GameTime - 2210))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picWarning1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 275 - (550 / 40) * (m_GameTime - 2210), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 2210)), New Size((550 / 20) * (m_GameTime - 2210), (240 / 20) * (m_GameTime - 2210))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
         If 2230 <= m_GameTime And m_GameTime <= 2269 Then
-            Graphics.FromImage(CanvasWork).DrawImage(picWarning1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picWarning1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
         If 2270 <= m_GameTime And m_GameTime <= 2370 Then
             Dim mat As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -645,21 +648,22 @@ Partial Public Class Form1
             With Graphics.FromImage(CanvasWork)
                 .Transform = mat
                 .DrawImage(picWarning1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
         If 2371 <= m_GameTime And m_GameTime <= 2410 Then
-            Graphics.FromImage(CanvasWork).DrawImage(picWarning1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picWarning1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
         If 2411 <= m_GameTime And m_GameTime <= 2430 Then
-            Graphics.FromImage(CanvasWork).DrawImage(picWarning1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + (550 / 40) * (m_GameTime - 2411), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 2411)), New Size(550 - (550 / 20) * (m_GameTime - 2411), 240 - (240 / 20) * (m_GameTime - 2411))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picWarning1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + (550 / 40) * (m_GameTime - 2411), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 2411)), New Size(550 - (550 / 20) * (m_GameTime - 2411), 240 - (240 / 20) * (m_GameTime - 2411))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
 
         If 3810 <= m_GameTime And m_GameTime <= 3829 Then
             ' Clear banner grow, using the start banner's arithmetic with t = m_GameTime - 3810.
-            Graphics.FromImage(CanvasWork).DrawImage(picClear1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 275 - (550 / 40) * (m_GameTime - 3810), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 3810)), New Size((550 / 20) * (m_GameTime - 3810), (240 / 20) * (m_GameTime - 3810))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picClear1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 275 - (550 / 40) * (m_GameTime - 3810), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 3810)), New Size((550 / 20) * (m_GameTime - 3810), (240 / 20) * (m_GameTime - 3810))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
         If 3830 <= m_GameTime And m_GameTime <= 3869 Then
-            Graphics.FromImage(CanvasWork).DrawImage(picClear1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picClear1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
         If 3870 <= m_GameTime And m_GameTime <= 3970 Then
             Dim mat As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -667,13 +671,14 @@ Partial Public Class Form1
             With Graphics.FromImage(CanvasWork)
                 .Transform = mat
                 .DrawImage(picClear1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
         If 3971 <= m_GameTime And m_GameTime <= 4010 Then
-            Graphics.FromImage(CanvasWork).DrawImage(picClear1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picClear1_1.Image, New Rectangle(New Point((B270 - 550) / 2, (B480 - 240) / 2), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
         If 4011 <= m_GameTime And m_GameTime <= 4030 Then
-            Graphics.FromImage(CanvasWork).DrawImage(picClear1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + (550 / 40) * (m_GameTime - 4011), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 4011)), New Size(550 - (550 / 20) * (m_GameTime - 4011), 240 - (240 / 20) * (m_GameTime - 4011))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            g.DrawImage(picClear1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + (550 / 40) * (m_GameTime - 4011), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 4011)), New Size(550 - (550 / 20) * (m_GameTime - 4011), 240 - (240 / 20) * (m_GameTime - 4011))), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
         End If
 
         ' The Next banner shows only for m_Back_No 1 to 6. Stage 7 uses picEnd1_1 below with the
@@ -684,10 +689,10 @@ Partial Public Class Form1
                 ' in the second group. The left half holds at B270/2 - 274 and the right half at
                 ' B270/2, so they meet at the center. In this grow phase the left half grows 13.7
                 ' by 12 per frame about its own center, x = (B270 - 274)/2, which is B270/2 - 137.
-                Graphics.FromImage(CanvasWork).DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2 + 274 / 2 - (274 / 40) * (m_GameTime - 4110), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 4110)), New Size((274 / 20) * (m_GameTime - 4110), (240 / 20) * (m_GameTime - 4110))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2 + 274 / 2 - (274 / 40) * (m_GameTime - 4110), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 4110)), New Size((274 / 20) * (m_GameTime - 4110), (240 / 20) * (m_GameTime - 4110))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 4130 <= m_GameTime And m_GameTime <= 4169 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 4170 <= m_GameTime And m_GameTime <= 4270 Then
                 Dim mat As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -698,25 +703,26 @@ Partial Public Class Form1
                 With Graphics.FromImage(CanvasWork)
                     .Transform = mat
                     .DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                    .Dispose()
                 End With
             End If
             If 4271 <= m_GameTime And m_GameTime <= 4310 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             ' Left half shrink: the corner moves in 6.85 and 6 per frame while the size drops 13.7
             ' by 12, so the center stays put.
             If 4311 <= m_GameTime And m_GameTime <= 4330 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2 + (274 / 40) * (m_GameTime - 4311), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 4311)), New Size(274 - (274 / 20) * (m_GameTime - 4311), 240 - (240 / 20) * (m_GameTime - 4311))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2 + (274 / 40) * (m_GameTime - 4311), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 4311)), New Size(274 - (274 / 20) * (m_GameTime - 4311), 240 - (240 / 20) * (m_GameTime - 4311))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
 
 
             If 4110 <= m_GameTime And m_GameTime <= 4129 Then
                 ' Right half: the source starts at x 274, and it grows about its own center,
                 ' B270/2 + 137.
-                Graphics.FromImage(CanvasWork).DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2 + 274 / 2 - (274 / 40) * (m_GameTime - 4110), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 4110)), New Size((274 / 20) * (m_GameTime - 4110), (240 / 20) * (m_GameTime - 4110))), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2 + 274 / 2 - (274 / 40) * (m_GameTime - 4110), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 4110)), New Size((274 / 20) * (m_GameTime - 4110), (240 / 20) * (m_GameTime - 4110))), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 4130 <= m_GameTime And m_GameTime <= 4169 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 4170 <= m_GameTime And m_GameTime <= 4270 Then
                 Dim mat As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -726,13 +732,14 @@ Partial Public Class Form1
                 With Graphics.FromImage(CanvasWork)
                     .Transform = mat
                     .DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                    .Dispose()
                 End With
             End If
             If 4271 <= m_GameTime And m_GameTime <= 4310 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 4311 <= m_GameTime And m_GameTime <= 4330 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2 + (274 / 40) * (m_GameTime - 4311), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 4311)), New Size(274 - (274 / 20) * (m_GameTime - 4311), 240 - (240 / 20) * (m_GameTime - 4311))), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picNext1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2 + (274 / 40) * (m_GameTime - 4311), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 4311)), New Size(274 - (274 / 20) * (m_GameTime - 4311), 240 - (240 / 20) * (m_GameTime - 4311))), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
         End If
 
@@ -743,21 +750,21 @@ Partial Public Class Form1
                 ' m_GameTime - 4051, the size is 3.6t by 8t and the corner sits 1.8t and 4t back
                 ' from that center. At t = 100 this gives 360 by 800 at (-6, 40), the rectangle
                 ' held from frame 4151.
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, CSng(180 - 6 - (1.8) * (m_GameTime - 4051)), 360 - 4 * (m_GameTime - 4051) + 80, CSng((360 / 100) * (m_GameTime - 4051)), CSng((800 / 100) * (m_GameTime - 4051)))
+                g.DrawImage(picLayerImage1_1.Image, CSng(180 - 6 - (1.8) * (m_GameTime - 4051)), 360 - 4 * (m_GameTime - 4051) + 80, CSng((360 / 100) * (m_GameTime - 4051)), CSng((800 / 100) * (m_GameTime - 4051)))
             End If
 
             If 4151 <= m_GameTime And m_GameTime <= 4350 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, -6, 40, 360, 800)
+                g.DrawImage(picLayerImage1_1.Image, -6, 40, 360, 800)
             End If
 
             If 4351 <= m_GameTime And m_GameTime <= 4450 Then
                 ' The reverse of the grow, closing back to zero size at (174, 440). The last drawn
                 ' frame, 4450, is t = 99, which gives 3.6 by 8.
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, CSng(-6 + (1.8) * (m_GameTime - 4351)), 40 + 4 * (m_GameTime - 4351), CSng(360 - (360 / 100) * (m_GameTime - 4351)), CSng(800 - (800 / 100) * (m_GameTime - 4351)))
+                g.DrawImage(picLayerImage1_1.Image, CSng(-6 + (1.8) * (m_GameTime - 4351)), 40 + 4 * (m_GameTime - 4351), CSng(360 - (360 / 100) * (m_GameTime - 4351)), CSng(800 - (800 / 100) * (m_GameTime - 4351)))
             End If
 
             If 4451 <= m_GameTime And m_GameTime <= 4500 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, 180 - 6, 440, 0, 0)
+                g.DrawImage(picLayerImage1_1.Image, 180 - 6, 440, 0, 0)
             End If
         End If
 
@@ -769,17 +776,17 @@ Partial Public Class Form1
                 ' Centered on (B270/2, B480/2): the corner moves back 2.75 and 3.6 per frame while
                 ' the size grows 5.5 by 7.2. At frame 4250 (t = 99) it is 544.5 by 712.8. From
                 ' 4251 it fills 0, 0, B270, B480.
-                Graphics.FromImage(CanvasWork).DrawImage(picBack0_0_0_Txt0_0_0.Image, CSng((B270 / 2) - (275 / 100) * (m_GameTime - 4151)), CSng((B480 / 2) - (360 / 100) * (m_GameTime - 4151)), CSng((550 / 100) * (m_GameTime - 4151)), CSng((720 / 100) * (m_GameTime - 4151)))
+                g.DrawImage(picBack0_0_0_Txt0_0_0.Image, CSng((B270 / 2) - (275 / 100) * (m_GameTime - 4151)), CSng((B480 / 2) - (360 / 100) * (m_GameTime - 4151)), CSng((550 / 100) * (m_GameTime - 4151)), CSng((720 / 100) * (m_GameTime - 4151)))
             End If
 
             If 4251 <= m_GameTime And m_GameTime <= 4400 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picBack0_0_0_Txt0_0_0.Image, 0, 0, B270, B480)
+                g.DrawImage(picBack0_0_0_Txt0_0_0.Image, 0, 0, B270, B480)
             End If
 
             If 4401 <= m_GameTime And m_GameTime <= 4500 Then
                 ' Shrinks by 5.5 by 7.2 per frame from the full B270 by B480, while the corner
                 ' moves in by half of that, drawing it toward the center.
-                Graphics.FromImage(CanvasWork).DrawImage(picBack0_0_0_Txt0_0_0.Image, CSng(0 + (275 / 100) * (m_GameTime - 4401)), CSng(0 + (360 / 100) * (m_GameTime - 4401)), CSng(B270 - (550 / 100) * (m_GameTime - 4401)), CSng(B480 - (720 / 100) * (m_GameTime - 4401)))
+                g.DrawImage(picBack0_0_0_Txt0_0_0.Image, CSng(0 + (275 / 100) * (m_GameTime - 4401)), CSng(0 + (360 / 100) * (m_GameTime - 4401)), CSng(B270 - (550 / 100) * (m_GameTime - 4401)), CSng(B480 - (720 / 100) * (m_GameTime - 4401)))
             End If
         End If
 
@@ -791,29 +798,29 @@ Partial Public Class Form1
                 If 4501 <= m_GameTime And m_GameTime <= 4520 Then
                     ' Grows 27.5 by 36 per frame about (275, 360). At frame 4520 (t = 19) it is
                     ' 522.5 by 684, and from 4521 it fills 0, 0, B270, B480.
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_1.Image, CSng((275) - (550 / 20) * (m_GameTime - 4501) / 2), CSng((360) - (720 / 20) * (m_GameTime - 4501) / 2), CSng((550 / 20) * (m_GameTime - 4501)), CSng((720 / 20) * (m_GameTime - 4501)))
+                    g.DrawImage(picCd_Im_0_1.Image, CSng((275) - (550 / 20) * (m_GameTime - 4501) / 2), CSng((360) - (720 / 20) * (m_GameTime - 4501) / 2), CSng((550 / 20) * (m_GameTime - 4501)), CSng((720 / 20) * (m_GameTime - 4501)))
                 End If
                 If 4521 <= m_GameTime And m_GameTime <= 4580 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_1.Image, 0, 0, B270, B480)
+                    g.DrawImage(picCd_Im_0_1.Image, 0, 0, B270, B480)
                 End If
                 If 4581 <= m_GameTime And m_GameTime <= 4600 Then
                     ' Shrinks by 27.5 by 36 per frame while the corner moves in by half of that.
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_1.Image, CSng(0 + (550 / 20) * (m_GameTime - 4581) / 2), CSng(0 + (720 / 20) * (m_GameTime - 4581) / 2), CSng(B270 - (550 / 20) * (m_GameTime - 4581)), CSng(B480 - (720 / 20) * (m_GameTime - 4581)))
+                    g.DrawImage(picCd_Im_0_1.Image, CSng(0 + (550 / 20) * (m_GameTime - 4581) / 2), CSng(0 + (720 / 20) * (m_GameTime - 4581) / 2), CSng(B270 - (550 / 20) * (m_GameTime - 4581)), CSng(B480 - (720 / 20) * (m_GameTime - 4581)))
                 End If
             End If
 
             If 4601 <= m_GameTime And m_GameTime <= 4700 Then
                 If 4601 <= m_GameTime And m_GameTime <= 4620 Then
                     ' Same 20-60-20 frame pattern as picCd_Im_0_1, one slot later.
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_2.Image, CSng((275) - (550 / 20) * (m_GameTime - 4601) / 2), CSng((360) - (720 / 20) * (m_GameTime - 4601) / 2), CSng((550 / 20) * (m_GameTime - 4601)), CSng((720 / 20) * (m_GameTime - 4601)))
+                    g.DrawImage(picCd_Im_0_2.Image, CSng((275) - (550 / 20) * (m_GameTime - 4601) / 2), CSng((360) - (720 / 20) * (m_GameTime - 4601) / 2), CSng((550 / 20) * (m_GameTime - 4601)), CSng((720 / 20) * (m_GameTime - 4601)))
                 End If
 
                 If 4621 <= m_GameTime And m_GameTime <= 4680 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_2.Image, 0, 0, B270, B480)
+                    g.DrawImage(picCd_Im_0_2.Image, 0, 0, B270, B480)
                 End If
 
                 If 4681 <= m_GameTime And m_GameTime <= 4700 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_2.Image, CSng(0 + (550 / 20) * (m_GameTime - 4681) / 2), CSng(0 + (720 / 20) * (m_GameTime - 4681) / 2), CSng(B270 - (550 / 20) * (m_GameTime - 4681)), CSng(B480 - (720 / 20) * (m_GameTime - 4681)))
+                    g.DrawImage(picCd_Im_0_2.Image, CSng(0 + (550 / 20) * (m_GameTime - 4681) / 2), CSng(0 + (720 / 20) * (m_GameTime - 4681) / 2), CSng(B270 - (550 / 20) * (m_GameTime - 4681)), CSng(B480 - (720 / 20) * (m_GameTime - 4681)))
                 End If
 
             End If
@@ -835,11 +842,12 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_3
                         .DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(276 - (430 / 10) * (m_GameTime - 4741) / 2, 461 - (430 / 10) * (m_GameTime - 4741) / 2), New Size((430 / 10) * (m_GameTime - 4741), (430 / 10) * (m_GameTime - 4741))), New Rectangle(New Point(61, 246), New Size(430, 430)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
 
                 If 4751 <= m_GameTime And m_GameTime <= 4790 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(61, 246), New Size(430, 430)), New Rectangle(New Point(61, 246), New Size(430, 430)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(61, 246), New Size(430, 430)), New Rectangle(New Point(61, 246), New Size(430, 430)), GraphicsUnit.Pixel)
                 End If
 
                 If 4791 <= m_GameTime And m_GameTime <= 4800 Then
@@ -849,53 +857,54 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_3
                         .DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(61 + (430 / 10) * (m_GameTime - 4791) / 2, 246 + (430 / 10) * (m_GameTime - 4791) / 2), New Size(430 - (430 / 10) * (m_GameTime - 4791), 430 - (430 / 10) * (m_GameTime - 4791))), New Rectangle(New Point(61, 246), New Size(430, 430)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
                 '-----------------------------------------------------------------------
                 If 4701 <= m_GameTime And m_GameTime <= 4710 Then
                     ' Grows 25 by 5 per frame about (275, 55), the center of the strip's region
                     ' (150 + 125, 30 + 25).
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(275 - (250 / 10) * (m_GameTime - 4701) / 2, 55 - (50 / 10) * (m_GameTime - 4701) / 2), New Size((250 / 10) * (m_GameTime - 4701), (50 / 10) * (m_GameTime - 4701))), New Rectangle(New Point(150, 30), New Size(250, 50)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(275 - (250 / 10) * (m_GameTime - 4701) / 2, 55 - (50 / 10) * (m_GameTime - 4701) / 2), New Size((250 / 10) * (m_GameTime - 4701), (50 / 10) * (m_GameTime - 4701))), New Rectangle(New Point(150, 30), New Size(250, 50)), GraphicsUnit.Pixel)
                 End If
                 If 4711 <= m_GameTime And m_GameTime <= 4790 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(150, 30), New Size(250, 50)), New Rectangle(New Point(150, 30), New Size(250, 50)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(150, 30), New Size(250, 50)), New Rectangle(New Point(150, 30), New Size(250, 50)), GraphicsUnit.Pixel)
                 End If
                 If 4791 <= m_GameTime And m_GameTime <= 4800 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(150 + (250 / 10) * (m_GameTime - 4791) / 2, 30 + (50 / 10) * (m_GameTime - 4791) / 2), New Size(250 - (250 / 10) * (m_GameTime - 4791), 50 - (50 / 10) * (m_GameTime - 4791))), New Rectangle(New Point(150, 30), New Size(250, 50)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(150 + (250 / 10) * (m_GameTime - 4791) / 2, 30 + (50 / 10) * (m_GameTime - 4791) / 2), New Size(250 - (250 / 10) * (m_GameTime - 4791), 50 - (50 / 10) * (m_GameTime - 4791))), New Rectangle(New Point(150, 30), New Size(250, 50)), GraphicsUnit.Pixel)
                 End If
                 '------------------------------------------------
                 If 4711 <= m_GameTime And m_GameTime <= 4720 Then
                     ' Grows 13 per frame each way about (125, 164), which is 60 + 65 and 99 + 65,
                     ' the center of this square's region.
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(125 - (130 / 10) * (m_GameTime - 4711) / 2, 164 - (130 / 10) * (m_GameTime - 4711) / 2), New Size((130 / 10) * (m_GameTime - 4711), (130 / 10) * (m_GameTime - 4711))), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(125 - (130 / 10) * (m_GameTime - 4711) / 2, 164 - (130 / 10) * (m_GameTime - 4711) / 2), New Size((130 / 10) * (m_GameTime - 4711), (130 / 10) * (m_GameTime - 4711))), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 If 4721 <= m_GameTime And m_GameTime <= 4790 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(60, 99), New Size(130, 130)), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(60, 99), New Size(130, 130)), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 If 4791 <= m_GameTime And m_GameTime <= 4800 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(60 + (130 / 10) * (m_GameTime - 4791) / 2, 99 + (130 / 10) * (m_GameTime - 4791) / 2), New Size(130 - (130 / 10) * (m_GameTime - 4791), 130 - (130 / 10) * (m_GameTime - 4791))), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(60 + (130 / 10) * (m_GameTime - 4791) / 2, 99 + (130 / 10) * (m_GameTime - 4791) / 2), New Size(130 - (130 / 10) * (m_GameTime - 4791), 130 - (130 / 10) * (m_GameTime - 4791))), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 '---------------------------------------------------
                 If 4721 <= m_GameTime And m_GameTime <= 4730 Then
                     ' Center (276, 164) is 211 + 65 and 99 + 65.
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(276 - (130 / 10) * (m_GameTime - 4721) / 2, 164 - (130 / 10) * (m_GameTime - 4721) / 2), New Size((130 / 10) * (m_GameTime - 4721), (130 / 10) * (m_GameTime - 4721))), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(276 - (130 / 10) * (m_GameTime - 4721) / 2, 164 - (130 / 10) * (m_GameTime - 4721) / 2), New Size((130 / 10) * (m_GameTime - 4721), (130 / 10) * (m_GameTime - 4721))), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 If 4731 <= m_GameTime And m_GameTime <= 4790 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(211, 99), New Size(130, 130)), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(211, 99), New Size(130, 130)), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 If 4791 <= m_GameTime And m_GameTime <= 4800 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(211 + (130 / 10) * (m_GameTime - 4791) / 2, 99 + (130 / 10) * (m_GameTime - 4791) / 2), New Size(130 - (130 / 10) * (m_GameTime - 4791), 130 - (130 / 10) * (m_GameTime - 4791))), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(211 + (130 / 10) * (m_GameTime - 4791) / 2, 99 + (130 / 10) * (m_GameTime - 4791) / 2), New Size(130 - (130 / 10) * (m_GameTime - 4791), 130 - (130 / 10) * (m_GameTime - 4791))), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 '------------------------------------------------
                 If 4731 <= m_GameTime And m_GameTime <= 4740 Then
                     ' Center (425, 164) is 360 + 65 and 99 + 65.
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(425 - (130 / 10) * (m_GameTime - 4731) / 2, 164 - (130 / 10) * (m_GameTime - 4731) / 2), New Size((130 / 10) * (m_GameTime - 4731), (130 / 10) * (m_GameTime - 4731))), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(425 - (130 / 10) * (m_GameTime - 4731) / 2, 164 - (130 / 10) * (m_GameTime - 4731) / 2), New Size((130 / 10) * (m_GameTime - 4731), (130 / 10) * (m_GameTime - 4731))), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 If 4741 <= m_GameTime And m_GameTime <= 4790 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(360, 99), New Size(130, 130)), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(360, 99), New Size(130, 130)), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 If 4791 <= m_GameTime And m_GameTime <= 4800 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(360 + (130 / 10) * (m_GameTime - 4791) / 2, 99 + (130 / 10) * (m_GameTime - 4791) / 2), New Size(130 - (130 / 10) * (m_GameTime - 4791), 130 - (130 / 10) * (m_GameTime - 4791))), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_3.Image, New Rectangle(New Point(360 + (130 / 10) * (m_GameTime - 4791) / 2, 99 + (130 / 10) * (m_GameTime - 4791) / 2), New Size(130 - (130 / 10) * (m_GameTime - 4791), 130 - (130 / 10) * (m_GameTime - 4791))), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 '----------------------------------------------------------------------------
             End If
@@ -910,11 +919,12 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_4
                         .DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(276 - (430 / 10) * (m_GameTime - 4841) / 2, 461 - (430 / 10) * (m_GameTime - 4841) / 2), New Size((430 / 10) * (m_GameTime - 4841), (430 / 10) * (m_GameTime - 4841))), New Rectangle(New Point(61, 246), New Size(430, 430)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
 
                 If 4851 <= m_GameTime And m_GameTime <= 4890 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(61, 246), New Size(430, 430)), New Rectangle(New Point(61, 246), New Size(430, 430)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(61, 246), New Size(430, 430)), New Rectangle(New Point(61, 246), New Size(430, 430)), GraphicsUnit.Pixel)
                 End If
 
                 If 4891 <= m_GameTime And m_GameTime <= 4900 Then
@@ -923,19 +933,20 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_4
                         .DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(61 + (430 / 10) * (m_GameTime - 4891) / 2, 246 + (430 / 10) * (m_GameTime - 4891) / 2), New Size(430 - (430 / 10) * (m_GameTime - 4891), 430 - (430 / 10) * (m_GameTime - 4891))), New Rectangle(New Point(61, 246), New Size(430, 430)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
                 '------------------------------------------------------------------------------------------
                 If 4801 <= m_GameTime And m_GameTime <= 4810 Then
                     ' Grows 33 by 8 per frame about (275, 48), the center of the strip's region
                     ' (110 + 165, 8 + 40).
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(275 - (330 / 10) * (m_GameTime - 4801) / 2, 48 - (80 / 10) * (m_GameTime - 4801) / 2), New Size((330 / 10) * (m_GameTime - 4801), (80 / 10) * (m_GameTime - 4801))), New Rectangle(New Point(110, 8), New Size(330, 80)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(275 - (330 / 10) * (m_GameTime - 4801) / 2, 48 - (80 / 10) * (m_GameTime - 4801) / 2), New Size((330 / 10) * (m_GameTime - 4801), (80 / 10) * (m_GameTime - 4801))), New Rectangle(New Point(110, 8), New Size(330, 80)), GraphicsUnit.Pixel)
                 End If
                 If 4811 <= m_GameTime And m_GameTime <= 4890 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(110, 8), New Size(330, 80)), New Rectangle(New Point(110, 8), New Size(330, 80)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(110, 8), New Size(330, 80)), New Rectangle(New Point(110, 8), New Size(330, 80)), GraphicsUnit.Pixel)
                 End If
                 If 4891 <= m_GameTime And m_GameTime <= 4900 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(110 + (330 / 10) * (m_GameTime - 4891) / 2, 8 + (80 / 10) * (m_GameTime - 4891) / 2), New Size(330 - (330 / 10) * (m_GameTime - 4891), 80 - (80 / 10) * (m_GameTime - 4891))), New Rectangle(New Point(110, 8), New Size(330, 80)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(110 + (330 / 10) * (m_GameTime - 4891) / 2, 8 + (80 / 10) * (m_GameTime - 4891) / 2), New Size(330 - (330 / 10) * (m_GameTime - 4891), 80 - (80 / 10) * (m_GameTime - 4891))), New Rectangle(New Point(110, 8), New Size(330, 80)), GraphicsUnit.Pixel)
                 End If
                 '---------------------------------------------------------------------------------------------------
                 If 4811 <= m_GameTime And m_GameTime <= 4820 Then
@@ -944,10 +955,11 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_4
                         .DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(125 - (130 / 10) * (m_GameTime - 4811) / 2, 164 - (130 / 10) * (m_GameTime - 4811) / 2), New Size((130 / 10) * (m_GameTime - 4811), (130 / 10) * (m_GameTime - 4811))), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
                 If 4821 <= m_GameTime And m_GameTime <= 4890 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(60, 99), New Size(130, 130)), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(60, 99), New Size(130, 130)), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 If 4891 <= m_GameTime And m_GameTime <= 4900 Then
                     Dim mat0_0_4 As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -955,6 +967,7 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_4
                         .DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(60 + (130 / 10) * (m_GameTime - 4891) / 2, 99 + (130 / 10) * (m_GameTime - 4891) / 2), New Size(130 - (130 / 10) * (m_GameTime - 4891), 130 - (130 / 10) * (m_GameTime - 4891))), New Rectangle(New Point(60, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
                 '---------------------------------------------------------------------
@@ -964,10 +977,11 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_4
                         .DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(276 - (130 / 10) * (m_GameTime - 4821) / 2, 164 - (130 / 10) * (m_GameTime - 4821) / 2), New Size((130 / 10) * (m_GameTime - 4821), (130 / 10) * (m_GameTime - 4821))), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
                 If 4831 <= m_GameTime And m_GameTime <= 4890 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(211, 99), New Size(130, 130)), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(211, 99), New Size(130, 130)), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 If 4891 <= m_GameTime And m_GameTime <= 4900 Then
                     Dim mat0_0_4 As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -975,6 +989,7 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_4
                         .DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(211 + (130 / 10) * (m_GameTime - 4891) / 2, 99 + (130 / 10) * (m_GameTime - 4891) / 2), New Size(130 - (130 / 10) * (m_GameTime - 4891), 130 - (130 / 10) * (m_GameTime - 4891))), New Rectangle(New Point(211, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
                 '-----------------------------------------------------
@@ -984,10 +999,11 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_4
                         .DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(425 - (130 / 10) * (m_GameTime - 4831) / 2, 164 - (130 / 10) * (m_GameTime - 4831) / 2), New Size((130 / 10) * (m_GameTime - 4831), (130 / 10) * (m_GameTime - 4831))), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
                 If 4841 <= m_GameTime And m_GameTime <= 4890 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(360, 99), New Size(130, 130)), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                    g.DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(360, 99), New Size(130, 130)), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
                 End If
                 If 4891 <= m_GameTime And m_GameTime <= 4900 Then
                     Dim mat0_0_4 As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -995,6 +1011,7 @@ Partial Public Class Form1
                     With Graphics.FromImage(CanvasWork)
                         .Transform = mat0_0_4
                         .DrawImage(picCd_Im_0_4.Image, New Rectangle(New Point(360 + (130 / 10) * (m_GameTime - 4891) / 2, 99 + (130 / 10) * (m_GameTime - 4891) / 2), New Size(130 - (130 / 10) * (m_GameTime - 4891), 130 - (130 / 10) * (m_GameTime - 4891))), New Rectangle(New Point(360, 99), New Size(130, 130)), GraphicsUnit.Pixel)
+                        .Dispose()
                     End With
                 End If
             End If
@@ -1023,6 +1040,7 @@ Partial Public Class Form1
                                     ' The 80 by 80 marker picture is scaled to half size to fit
                                     ' the 40 by 40 box.
                                     .DrawImage(picLockMk1_2.Image, New Rectangle(New Point(ch_Lock_Layer_Ob_V6_Val0_0_0_x(ch_Lock_Layer_Ob_V6_Val0_0_0_Cnt) - 15, ch_Lock_Layer_Ob_V6_Val0_0_0_y(ch_Lock_Layer_Ob_V6_Val0_0_0_Cnt) - 15), New Size(40, 40)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                    .Dispose()
                                 End With
                             End If
                         End If
@@ -1038,6 +1056,7 @@ Partial Public Class Form1
                                 With Graphics.FromImage(CanvasWork)
                                     .Transform = mat0_0_1
                                     .DrawImage(picLockMk1_2.Image, New Rectangle(New Point(ch_Lock_Layer_Ob_V6_Val0_0_1_x(ch_Lock_Layer_Ob_V6_Val0_0_1_Cnt) - 15, ch_Lock_Layer_Ob_V6_Val0_0_1_y(ch_Lock_Layer_Ob_V6_Val0_0_1_Cnt) - 15), New Size(40, 40)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                    .Dispose()
                                 End With
                             End If
                         End If
@@ -1053,18 +1072,18 @@ Partial Public Class Form1
                 ' The layer image appears a second time, growing at the same rates but about (275,
                 ' 489). It reaches 360 by 800 at (95, 89), which is 275 - 180 and 489 - 400, the
                 ' hold rectangle.
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, CSng(275 - (1.8) * (m_GameTime - 5001)), 409 - 4 * (m_GameTime - 5001) + 80, CSng((360 / 100) * (m_GameTime - 5001)), CSng((800 / 100) * (m_GameTime - 5001)))
+                g.DrawImage(picLayerImage1_1.Image, CSng(275 - (1.8) * (m_GameTime - 5001)), 409 - 4 * (m_GameTime - 5001) + 80, CSng((360 / 100) * (m_GameTime - 5001)), CSng((800 / 100) * (m_GameTime - 5001)))
             End If
             If 5101 <= m_GameTime And m_GameTime <= 5500 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, 95, 89, 360, 800)
+                g.DrawImage(picLayerImage1_1.Image, 95, 89, 360, 800)
             End If
             If 5501 <= m_GameTime And m_GameTime <= 5600 Then
                 ' Back to zero size at (275, 489) over 100 frames. The last drawn frame, 5600, is
                 ' 3.6 by 8.
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, CSng(95 + (1.8) * (m_GameTime - 5501)), 89 + 4 * (m_GameTime - 5501), CSng(360 - (360 / 100) * (m_GameTime - 5501)), CSng(800 - (800 / 100) * (m_GameTime - 5501)))
+                g.DrawImage(picLayerImage1_1.Image, CSng(95 + (1.8) * (m_GameTime - 5501)), 89 + 4 * (m_GameTime - 5501), CSng(360 - (360 / 100) * (m_GameTime - 5501)), CSng(800 - (800 / 100) * (m_GameTime - 5501)))
             End If
             If 5601 <= m_GameTime And m_GameTime <= 5900 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picLayerImage1_1.Image, 275, 489, 0, 0)
+                g.DrawImage(picLayerImage1_1.Image, 275, 489, 0, 0)
             End If
         End If
 
@@ -1073,10 +1092,10 @@ Partial Public Class Form1
             If 5610 <= m_GameTime And m_GameTime <= 5629 Then
                 ' picEnd1_1 uses the two-half layout and timing of the Next banner, 1500 frames
                 ' later (5610 instead of 4110).
-                Graphics.FromImage(CanvasWork).DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2 + 274 / 2 - (274 / 40) * (m_GameTime - 5610), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 5610)), New Size((274 / 20) * (m_GameTime - 5610), (240 / 20) * (m_GameTime - 5610))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2 + 274 / 2 - (274 / 40) * (m_GameTime - 5610), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 5610)), New Size((274 / 20) * (m_GameTime - 5610), (240 / 20) * (m_GameTime - 5610))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 5630 <= m_GameTime And m_GameTime <= 5669 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 5670 <= m_GameTime And m_GameTime <= 5770 Then
                 Dim mat As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -1084,20 +1103,21 @@ Partial Public Class Form1
                 With Graphics.FromImage(CanvasWork)
                     .Transform = mat
                     .DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                    .Dispose()
                 End With
             End If
             If 5771 <= m_GameTime And m_GameTime <= 5810 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 5811 <= m_GameTime And m_GameTime <= 5830 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2 + (274 / 40) * (m_GameTime - 5811), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 5811)), New Size(274 - (274 / 20) * (m_GameTime - 5811), 240 - (240 / 20) * (m_GameTime - 5811))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 - 274 / 2 + (274 / 40) * (m_GameTime - 5811), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 5811)), New Size(274 - (274 / 20) * (m_GameTime - 5811), 240 - (240 / 20) * (m_GameTime - 5811))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
 
             If 5610 <= m_GameTime And m_GameTime <= 5629 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2 + 274 / 2 - (274 / 40) * (m_GameTime - 5610), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 5610)), New Size((274 / 20) * (m_GameTime - 5610), (240 / 20) * (m_GameTime - 5610))), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2 + 274 / 2 - (274 / 40) * (m_GameTime - 5610), (B480 - 240) / 2 + 120 - (240 / 40) * (m_GameTime - 5610)), New Size((274 / 20) * (m_GameTime - 5610), (240 / 20) * (m_GameTime - 5610))), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 5630 <= m_GameTime And m_GameTime <= 5669 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 5670 <= m_GameTime And m_GameTime <= 5770 Then
                 Dim mat As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -1105,13 +1125,14 @@ Partial Public Class Form1
                 With Graphics.FromImage(CanvasWork)
                     .Transform = mat
                     .DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                    .Dispose()
                 End With
             End If
             If 5771 <= m_GameTime And m_GameTime <= 5810 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2, (B480 - 240) / 2), New Size(274, 240)), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
             If 5811 <= m_GameTime And m_GameTime <= 5830 Then
-                Graphics.FromImage(CanvasWork).DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2 + (274 / 40) * (m_GameTime - 5811), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 5811)), New Size(274 - (274 / 20) * (m_GameTime - 5811), 240 - (240 / 20) * (m_GameTime - 5811))), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g.DrawImage(picEnd1_1.Image, New Rectangle(New Point((B270 - 274) / 2 + 274 / 2 + (274 / 40) * (m_GameTime - 5811), (B480 - 240) / 2 + (240 / 40) * (m_GameTime - 5811)), New Size(274 - (274 / 20) * (m_GameTime - 5811), 240 - (240 / 20) * (m_GameTime - 5811))), New Rectangle(New Point(274 * 1, 0), New Size(274, 240)), GraphicsUnit.Pixel)
             End If
         End If
 
@@ -1123,15 +1144,15 @@ Partial Public Class Form1
                 ' With t = m_GameTime - 5900, the size is 28t by 4t and the corner sits 14t and 2t
                 ' back from (275, 100). At t = 10 that would be 280 by 40 at (135, 80), the hold
                 ' rectangle.
-                Graphics.FromImage(CanvasWork).DrawImage(picScore1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (211 + Brs_qq))), CSng((1) * (100 - (400 / 200) * (m_GameTime - (211 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (211 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (211 + Brs_qq))))
+                g.DrawImage(picScore1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (211 + Brs_qq))), CSng((1) * (100 - (400 / 200) * (m_GameTime - (211 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (211 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (211 + Brs_qq))))
             End If
             If 221 + Brs_qq <= m_GameTime And m_GameTime <= 1120 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picScore1_1.Image, 135, 80, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picScore1_1.Image, 135, 80, 280, CSng((4 / 1) * (10)))
             End If
             If 1121 + Brs_qq <= m_GameTime And m_GameTime <= 1130 + Brs_qq Then
                 ' Shrinks 28 by 4 per frame while the corner moves in by half of that. The last
                 ' drawn frame, 6819, is 28 by 4.
-                Graphics.FromImage(CanvasWork).DrawImage(picScore1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1121 + Brs_qq))), CSng(80 + (400 / 200) * (m_GameTime - (1121 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1121 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1121 + Brs_qq))))
+                g.DrawImage(picScore1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1121 + Brs_qq))), CSng(80 + (400 / 200) * (m_GameTime - (1121 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1121 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1121 + Brs_qq))))
             End If
 
             Dim Family As Font = New Font("Geneva", 8, FontStyle.Bold)
@@ -1155,13 +1176,13 @@ Partial Public Class Form1
             ' Brs_qq. So rows appear top to bottom 20 frames apart and leave bottom to top 10
             ' frames apart.
             If 231 + Brs_qq <= m_GameTime And m_GameTime <= 240 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (231 + Brs_qq))), CSng((1) * (150 - (400 / 200) * (m_GameTime - (231 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (231 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (231 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (231 + Brs_qq))), CSng((1) * (150 - (400 / 200) * (m_GameTime - (231 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (231 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (231 + Brs_qq))))
             End If
             If 241 + Brs_qq <= m_GameTime And m_GameTime <= 1110 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 130, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 130, 280, CSng((4 / 1) * (10)))
             End If
             If 1111 + Brs_qq <= m_GameTime And m_GameTime <= 1120 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1111 + Brs_qq))), CSng(130 + (400 / 200) * (m_GameTime - (1111 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1111 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1111 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1111 + Brs_qq))), CSng(130 + (400 / 200) * (m_GameTime - (1111 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1111 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1111 + Brs_qq))))
             End If
             ' The text frame range equals its row's hold range, so the text never sits on a
             ' growing or shrinking row.
@@ -1169,125 +1190,125 @@ Partial Public Class Form1
                 ' Row n shows m_Score - 322(n - 1). Example: an m_Score of 10000 gives 10000 on
                 ' row 1 and 7102 on row 10. A score below 2898 makes the lowest rows negative. Str
                 ' puts a leading space before non-negative values.
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_01 : " + Str(m_Score), Family, Brsh, dp1)
+                g.DrawString("SC_NO_01 : " + Str(m_Score), Family, Brsh, dp1)
             End If
 
             If 251 + Brs_qq <= m_GameTime And m_GameTime <= 260 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (251 + Brs_qq))), CSng((1) * (ch_Teki1_1_Mem_MAX - (400 / 200) * (m_GameTime - (251 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (251 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (251 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (251 + Brs_qq))), CSng((1) * (ch_Teki1_1_Mem_MAX - (400 / 200) * (m_GameTime - (251 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (251 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (251 + Brs_qq))))
             End If
             If 261 + Brs_qq <= m_GameTime And m_GameTime <= 1100 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 180, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 180, 280, CSng((4 / 1) * (10)))
             End If
             If 1101 + Brs_qq <= m_GameTime And m_GameTime <= 1110 + Brs_qq Then
 
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1101 + Brs_qq))), CSng(180 + (400 / 200) * (m_GameTime - (1101 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1101 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1101 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1101 + Brs_qq))), CSng(180 + (400 / 200) * (m_GameTime - (1101 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1101 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1101 + Brs_qq))))
             End If
             If 261 + Brs_qq <= m_GameTime And m_GameTime <= 1100 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_02 : " + Str(m_Score - 322), Family, Brsh, dp2)
+                g.DrawString("SC_NO_02 : " + Str(m_Score - 322), Family, Brsh, dp2)
             End If
 
             If 271 + Brs_qq <= m_GameTime And m_GameTime <= 280 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (271 + Brs_qq))), CSng((1) * (250 - (400 / 200) * (m_GameTime - (271 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (271 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (271 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (271 + Brs_qq))), CSng((1) * (250 - (400 / 200) * (m_GameTime - (271 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (271 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (271 + Brs_qq))))
             End If
             If 281 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 230, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 230, 280, CSng((4 / 1) * (10)))
             End If
             If 1091 + Brs_qq <= m_GameTime And m_GameTime <= 1100 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1091 + Brs_qq))), CSng(230 + (400 / 200) * (m_GameTime - (1091 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1091 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1091 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1091 + Brs_qq))), CSng(230 + (400 / 200) * (m_GameTime - (1091 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1091 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1091 + Brs_qq))))
             End If
             If 281 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_03 : " + Str(m_Score - 322 * 2), Family, Brsh, dp3)
+                g.DrawString("SC_NO_03 : " + Str(m_Score - 322 * 2), Family, Brsh, dp3)
             End If
 
             If 291 + Brs_qq <= m_GameTime And m_GameTime <= 300 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (291 + Brs_qq))), CSng((1) * (300 - (400 / 200) * (m_GameTime - (291 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (291 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (291 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (291 + Brs_qq))), CSng((1) * (300 - (400 / 200) * (m_GameTime - (291 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (291 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (291 + Brs_qq))))
             End If
             If 301 + Brs_qq <= m_GameTime And m_GameTime <= 1080 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 280, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 280, 280, CSng((4 / 1) * (10)))
             End If
             If 1081 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1081 + Brs_qq))), CSng(280 + (400 / 200) * (m_GameTime - (1081 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1081 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1081 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1081 + Brs_qq))), CSng(280 + (400 / 200) * (m_GameTime - (1081 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1081 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1081 + Brs_qq))))
             End If
             If 301 + Brs_qq <= m_GameTime And m_GameTime <= 1080 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_04 : " + Str(m_Score - 322 * 3), Family, Brsh, dp4)
+                g.DrawString("SC_NO_04 : " + Str(m_Score - 322 * 3), Family, Brsh, dp4)
             End If
 
             If 311 + Brs_qq <= m_GameTime And m_GameTime <= 320 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (311 + Brs_qq))), CSng((1) * (350 - (400 / 200) * (m_GameTime - (311 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (311 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (311 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (311 + Brs_qq))), CSng((1) * (350 - (400 / 200) * (m_GameTime - (311 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (311 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (311 + Brs_qq))))
             End If
             If 321 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 330, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 330, 280, CSng((4 / 1) * (10)))
             End If
             If 1071 + Brs_qq <= m_GameTime And m_GameTime <= 1080 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1071 + Brs_qq))), CSng(330 + (400 / 200) * (m_GameTime - (1071 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1071 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1071 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1071 + Brs_qq))), CSng(330 + (400 / 200) * (m_GameTime - (1071 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1071 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1071 + Brs_qq))))
             End If
             If 321 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_05 : " + Str(m_Score - 322 * 4), Family, Brsh, dp5)
+                g.DrawString("SC_NO_05 : " + Str(m_Score - 322 * 4), Family, Brsh, dp5)
             End If
 
             If 331 + Brs_qq <= m_GameTime And m_GameTime <= 340 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (331 + Brs_qq))), CSng((1) * (400 - (400 / 200) * (m_GameTime - (331 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (331 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (331 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (331 + Brs_qq))), CSng((1) * (400 - (400 / 200) * (m_GameTime - (331 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (331 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (331 + Brs_qq))))
             End If
             If 341 + Brs_qq <= m_GameTime And m_GameTime <= 1060 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 380, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 380, 280, CSng((4 / 1) * (10)))
             End If
             If 1061 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1061 + Brs_qq))), CSng(380 + (400 / 200) * (m_GameTime - (1061 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1061 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1061 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1061 + Brs_qq))), CSng(380 + (400 / 200) * (m_GameTime - (1061 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1061 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1061 + Brs_qq))))
             End If
             If 341 + Brs_qq <= m_GameTime And m_GameTime <= 1060 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_06 : " + Str(m_Score - 322 * 5), Family, Brsh, dp6)
+                g.DrawString("SC_NO_06 : " + Str(m_Score - 322 * 5), Family, Brsh, dp6)
             End If
 
             If 351 + Brs_qq <= m_GameTime And m_GameTime <= 360 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (351 + Brs_qq))), CSng((1) * (450 - (400 / 200) * (m_GameTime - (351 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (351 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (351 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (351 + Brs_qq))), CSng((1) * (450 - (400 / 200) * (m_GameTime - (351 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (351 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (351 + Brs_qq))))
             End If
             If 361 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 430, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 430, 280, CSng((4 / 1) * (10)))
             End If
             If 1051 + Brs_qq <= m_GameTime And m_GameTime <= 1060 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1051 + Brs_qq))), CSng(430 + (400 / 200) * (m_GameTime - (1051 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1051 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1051 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1051 + Brs_qq))), CSng(430 + (400 / 200) * (m_GameTime - (1051 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1051 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1051 + Brs_qq))))
             End If
             If 361 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_07 : " + Str(m_Score - 322 * 6), Family, Brsh, dp7)
+                g.DrawString("SC_NO_07 : " + Str(m_Score - 322 * 6), Family, Brsh, dp7)
             End If
 
             If 371 + Brs_qq <= m_GameTime And m_GameTime <= 380 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (371 + Brs_qq))), CSng((1) * (500 - (400 / 200) * (m_GameTime - (371 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (371 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (371 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (371 + Brs_qq))), CSng((1) * (500 - (400 / 200) * (m_GameTime - (371 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (371 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (371 + Brs_qq))))
             End If
             If 381 + Brs_qq <= m_GameTime And m_GameTime <= 1040 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 480, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 480, 280, CSng((4 / 1) * (10)))
             End If
             If 1041 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1041 + Brs_qq))), CSng(480 + (400 / 200) * (m_GameTime - (1041 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1041 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1041 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1041 + Brs_qq))), CSng(480 + (400 / 200) * (m_GameTime - (1041 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1041 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1041 + Brs_qq))))
             End If
             If 381 + Brs_qq <= m_GameTime And m_GameTime <= 1040 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_08 : " + Str(m_Score - 322 * 7), Family, Brsh, dp8)
+                g.DrawString("SC_NO_08 : " + Str(m_Score - 322 * 7), Family, Brsh, dp8)
             End If
 
             If 391 + Brs_qq <= m_GameTime And m_GameTime <= 400 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (391 + Brs_qq))), CSng((1) * (550 - (400 / 200) * (m_GameTime - (391 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (391 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (391 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (391 + Brs_qq))), CSng((1) * (550 - (400 / 200) * (m_GameTime - (391 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (391 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (391 + Brs_qq))))
             End If
             If 401 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 530, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 530, 280, CSng((4 / 1) * (10)))
             End If
             If 1031 + Brs_qq <= m_GameTime And m_GameTime <= 1040 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1031 + Brs_qq))), CSng(530 + (400 / 200) * (m_GameTime - (1031 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1031 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1031 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1031 + Brs_qq))), CSng(530 + (400 / 200) * (m_GameTime - (1031 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1031 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1031 + Brs_qq))))
             End If
             If 401 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_09 : " + Str(m_Score - 322 * 8), Family, Brsh, dp9)
+                g.DrawString("SC_NO_09 : " + Str(m_Score - 322 * 8), Family, Brsh, dp9)
             End If
 
             If 411 + Brs_qq <= m_GameTime And m_GameTime <= 420 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (411 + Brs_qq))), CSng((1) * (600 - (400 / 200) * (m_GameTime - (411 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (411 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (411 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (411 + Brs_qq))), CSng((1) * (600 - (400 / 200) * (m_GameTime - (411 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (411 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (411 + Brs_qq))))
             End If
             If 421 + Brs_qq <= m_GameTime And m_GameTime <= 1020 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, 135, 580, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picRanking1_1.Image, 135, 580, 280, CSng((4 / 1) * (10)))
             End If
             If 1021 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1021 + Brs_qq))), CSng(580 + (400 / 200) * (m_GameTime - (1021 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1021 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1021 + Brs_qq))))
+                g.DrawImage(picRanking1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1021 + Brs_qq))), CSng(580 + (400 / 200) * (m_GameTime - (1021 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1021 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1021 + Brs_qq))))
             End If
             If 421 + Brs_qq <= m_GameTime And m_GameTime <= 1020 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_10 : " + Str(m_Score - 322 * 9), Family, Brsh, dp_1)
+                g.DrawString("SC_NO_10 : " + Str(m_Score - 322 * 9), Family, Brsh, dp_1)
             End If
         End If
 
@@ -1299,13 +1320,13 @@ Partial Public Class Form1
             ' never on screen together.
             Dim Brs_qq As Integer = 1000 * 6 + 900
             If 211 + Brs_qq <= m_GameTime And m_GameTime <= 220 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKiroku1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (211 + Brs_qq))), CSng((1) * (100 - (400 / 200) * (m_GameTime - (211 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (211 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (211 + Brs_qq))))
+                g.DrawImage(picKiroku1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (211 + Brs_qq))), CSng((1) * (100 - (400 / 200) * (m_GameTime - (211 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (211 + Brs_qq))), CSng((4 / 1) * (m_GameTime - (211 + Brs_qq))))
             End If
             If 221 + Brs_qq <= m_GameTime And m_GameTime <= 1120 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKiroku1_1.Image, 135, 80, 280, CSng((4 / 1) * (10)))
+                g.DrawImage(picKiroku1_1.Image, 135, 80, 280, CSng((4 / 1) * (10)))
             End If
             If 1121 + Brs_qq <= m_GameTime And m_GameTime <= 1130 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKiroku1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1121 + Brs_qq))), CSng(80 + (400 / 200) * (m_GameTime - (1121 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1121 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1121 + Brs_qq))))
+                g.DrawImage(picKiroku1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1121 + Brs_qq))), CSng(80 + (400 / 200) * (m_GameTime - (1121 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1121 + Brs_qq))), CSng((4 / 1) * (10) - (4 / 1) * (m_GameTime - (1121 + Brs_qq))))
             End If
 
             Dim Family As Font = New Font("Geneva", 8, FontStyle.Bold)
@@ -1329,94 +1350,94 @@ Partial Public Class Form1
                 ' Record boxes are 280 by 90. With t = m_GameTime - (231 + Brs_qq), the size is
                 ' 28t by 9t and the corner sits 14t and 4.5t back from (275, 175). At t = 10 this
                 ' is the hold box at (135, 130).
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (231 + Brs_qq))), CSng((1) * (175 - (45 / 10) * (m_GameTime - (231 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (231 + Brs_qq))), (9) * (m_GameTime - (231 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (231 + Brs_qq))), CSng((1) * (175 - (45 / 10) * (m_GameTime - (231 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (231 + Brs_qq))), (9) * (m_GameTime - (231 + Brs_qq)))
             End If
             If 241 + Brs_qq <= m_GameTime And m_GameTime <= 1110 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 130, 280, 90)
+                g.DrawImage(picKirokuHyou1_1.Image, 135, 130, 280, 90)
             End If
             If 1111 + Brs_qq <= m_GameTime And m_GameTime <= 1120 + Brs_qq Then
                 ' Shrinks 28 by 9 per frame while the corner moves in by half of that, about the
                 ' same center (275, 175).
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1111 + Brs_qq))), CSng(130 + (45 / 10) * (m_GameTime - (1111 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1111 + Brs_qq))), (90) - (9) * (m_GameTime - (1111 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1111 + Brs_qq))), CSng(130 + (45 / 10) * (m_GameTime - (1111 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1111 + Brs_qq))), (90) - (9) * (m_GameTime - (1111 + Brs_qq)))
             End If
             If 241 + Brs_qq <= m_GameTime And m_GameTime <= 1110 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("SCORE: ", Family, Brsh, dp1)
+                g.DrawString("SCORE: ", Family, Brsh, dp1)
             End If
 
             If 261 + Brs_qq <= m_GameTime And m_GameTime <= 1100 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString(Str(m_Score), Family, Brsh, dp2)
+                g.DrawString(Str(m_Score), Family, Brsh, dp2)
             End If
 
             If 271 + Brs_qq <= m_GameTime And m_GameTime <= 280 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (271 + Brs_qq))), CSng((1) * (275 - (45 / 10) * (m_GameTime - (271 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (271 + Brs_qq))), (9) * (m_GameTime - (271 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (271 + Brs_qq))), CSng((1) * (275 - (45 / 10) * (m_GameTime - (271 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (271 + Brs_qq))), (9) * (m_GameTime - (271 + Brs_qq)))
             End If
             If 281 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 230, 280, 90)
+                g.DrawImage(picKirokuHyou1_1.Image, 135, 230, 280, 90)
             End If
             If 1091 + Brs_qq <= m_GameTime And m_GameTime <= 1100 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1091 + Brs_qq))), CSng(230 + (45 / 10) * (m_GameTime - (1091 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1091 + Brs_qq))), (90) - (9) * (m_GameTime - (1091 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1091 + Brs_qq))), CSng(230 + (45 / 10) * (m_GameTime - (1091 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1091 + Brs_qq))), (90) - (9) * (m_GameTime - (1091 + Brs_qq)))
             End If
             If 281 + Brs_qq <= m_GameTime And m_GameTime <= 1090 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("GEKITUI : ", Family, Brsh, dp3)
+                g.DrawString("GEKITUI : ", Family, Brsh, dp3)
             End If
 
             If 301 + Brs_qq <= m_GameTime And m_GameTime <= 1080 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString(Str(m_Gekituisuu), Family, Brsh, dp4)
+                g.DrawString(Str(m_Gekituisuu), Family, Brsh, dp4)
             End If
 
             If 311 + Brs_qq <= m_GameTime And m_GameTime <= 320 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (311 + Brs_qq))), CSng((1) * (375 - (45 / 10) * (m_GameTime - (311 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (311 + Brs_qq))), (9) * (m_GameTime - (311 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (311 + Brs_qq))), CSng((1) * (375 - (45 / 10) * (m_GameTime - (311 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (311 + Brs_qq))), (9) * (m_GameTime - (311 + Brs_qq)))
             End If
             If 321 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 330, 280, 90)
+                g.DrawImage(picKirokuHyou1_1.Image, 135, 330, 280, 90)
             End If
             If 1071 + Brs_qq <= m_GameTime And m_GameTime <= 1080 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1071 + Brs_qq))), CSng(330 + (45 / 10) * (m_GameTime - (1071 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1071 + Brs_qq))), (90) - (9) * (m_GameTime - (1071 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1071 + Brs_qq))), CSng(330 + (45 / 10) * (m_GameTime - (1071 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1071 + Brs_qq))), (90) - (9) * (m_GameTime - (1071 + Brs_qq)))
             End If
             If 321 + Brs_qq <= m_GameTime And m_GameTime <= 1070 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("ITEM : ", Family, Brsh, dp5)
+                g.DrawString("ITEM : ", Family, Brsh, dp5)
             End If
 
             If 341 + Brs_qq <= m_GameTime And m_GameTime <= 1060 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString(Str(m_Itemusuu), Family, Brsh, dp6)
+                g.DrawString(Str(m_Itemusuu), Family, Brsh, dp6)
             End If
 
             If 351 + Brs_qq <= m_GameTime And m_GameTime <= 360 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (351 + Brs_qq))), CSng((1) * (475 - (45 / 10) * (m_GameTime - (351 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (351 + Brs_qq))), (9) * (m_GameTime - (351 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (351 + Brs_qq))), CSng((1) * (475 - (45 / 10) * (m_GameTime - (351 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (351 + Brs_qq))), (9) * (m_GameTime - (351 + Brs_qq)))
             End If
             If 361 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 430, 280, 90)
+                g.DrawImage(picKirokuHyou1_1.Image, 135, 430, 280, 90)
             End If
             If 1051 + Brs_qq <= m_GameTime And m_GameTime <= 1060 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1051 + Brs_qq))), CSng(430 + (45 / 10) * (m_GameTime - (1051 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1051 + Brs_qq))), (90) - (9) * (m_GameTime - (1051 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1051 + Brs_qq))), CSng(430 + (45 / 10) * (m_GameTime - (1051 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1051 + Brs_qq))), (90) - (9) * (m_GameTime - (1051 + Brs_qq)))
             End If
             If 361 + Brs_qq <= m_GameTime And m_GameTime <= 1050 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("GAME TIME : ", Family, Brsh, dp7)
+                g.DrawString("GAME TIME : ", Family, Brsh, dp7)
             End If
 
             If 381 + Brs_qq <= m_GameTime And m_GameTime <= 1040 + Brs_qq Then
                 ' Shows the frame counter itself, so the number changes with m_GameTime while it
                 ' is on screen. On its first frame, 7281, it reads 7281.
-                Graphics.FromImage(CanvasWork).DrawString(Str(m_GameTime), Family, Brsh, dp8)
+                g.DrawString(Str(m_GameTime), Family, Brsh, dp8)
             End If
 
             If 391 + Brs_qq <= m_GameTime And m_GameTime <= 400 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (391 + Brs_qq))), CSng((1) * (575 - (45 / 10) * (m_GameTime - (391 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (391 + Brs_qq))), (9) * (m_GameTime - (391 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(275 - (280 / 20) * (m_GameTime - (391 + Brs_qq))), CSng((1) * (575 - (45 / 10) * (m_GameTime - (391 + Brs_qq)))), CSng((28 / 1) * (m_GameTime - (391 + Brs_qq))), (9) * (m_GameTime - (391 + Brs_qq)))
             End If
             If 401 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, 135, 530, 280, 90)
+                g.DrawImage(picKirokuHyou1_1.Image, 135, 530, 280, 90)
             End If
             If 1031 + Brs_qq <= m_GameTime And m_GameTime <= 1040 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1031 + Brs_qq))), CSng(530 + (45 / 10) * (m_GameTime - (1031 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1031 + Brs_qq))), (90) - (9) * (m_GameTime - (1031 + Brs_qq)))
+                g.DrawImage(picKirokuHyou1_1.Image, CSng(135 + (280 / 20) * (m_GameTime - (1031 + Brs_qq))), CSng(530 + (45 / 10) * (m_GameTime - (1031 + Brs_qq))), CSng(280 - (280 / 10) * (m_GameTime - (1031 + Brs_qq))), (90) - (9) * (m_GameTime - (1031 + Brs_qq)))
             End If
             If 401 + Brs_qq <= m_GameTime And m_GameTime <= 1030 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawString("TOTAL : ", Family, Brsh, dp9)
+                g.DrawString("TOTAL : ", Family, Brsh, dp9)
             End If
 
             If 421 + Brs_qq <= m_GameTime And m_GameTime <= 1020 + Brs_qq Then
                 ' TOTAL adds the four values shown above, with m_GameTime read live here as well.
                 ' Example: a score of 10000, 50, 5 and frame 7321 give 17376.
-                Graphics.FromImage(CanvasWork).DrawString(Str(m_Score + m_Gekituisuu + m_Itemusuu + m_GameTime), Family, Brsh, dp_1)
+                g.DrawString(Str(m_Score + m_Gekituisuu + m_Itemusuu + m_GameTime), Family, Brsh, dp_1)
             End If
 
 
@@ -1429,10 +1450,10 @@ Partial Public Class Form1
             If 4110 + Brs_qq <= m_GameTime And m_GameTime <= 4129 + Brs_qq Then
                 ' A 548 by 548 square growing 27.4 per frame about (B270/2, B480/2), since (B270 -
                 ' 548)/2 + 274 equals B270/2. At frame 8119 it is 520.6 on each side.
-                Graphics.FromImage(CanvasWork).DrawImage(picComplete1_1.Image, New Rectangle(New Point((B270 - 548) / 2 + 548 / 2 - (548 / 40) * (m_GameTime - (4110 + Brs_qq)), (B480 - 548) / 2 + 548 / 2 - (548 / 40) * (m_GameTime - (4110 + Brs_qq))), New Size((548 / 20) * (m_GameTime - (4110 + Brs_qq)), (548 / 20) * (m_GameTime - (4110 + Brs_qq)))), New Rectangle(New Point(0, 0), New Size(548, 548)), GraphicsUnit.Pixel)
+                g.DrawImage(picComplete1_1.Image, New Rectangle(New Point((B270 - 548) / 2 + 548 / 2 - (548 / 40) * (m_GameTime - (4110 + Brs_qq)), (B480 - 548) / 2 + 548 / 2 - (548 / 40) * (m_GameTime - (4110 + Brs_qq))), New Size((548 / 20) * (m_GameTime - (4110 + Brs_qq)), (548 / 20) * (m_GameTime - (4110 + Brs_qq)))), New Rectangle(New Point(0, 0), New Size(548, 548)), GraphicsUnit.Pixel)
             End If
             If 4130 + Brs_qq <= m_GameTime And m_GameTime <= 4169 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picComplete1_1.Image, New Rectangle(New Point((B270 - 548) / 2, (B480 - 548) / 2), New Size(548, 548)), New Rectangle(New Point(0, 0), New Size(548, 548)), GraphicsUnit.Pixel)
+                g.DrawImage(picComplete1_1.Image, New Rectangle(New Point((B270 - 548) / 2, (B480 - 548) / 2), New Size(548, 548)), New Rectangle(New Point(0, 0), New Size(548, 548)), GraphicsUnit.Pixel)
             End If
             If 4170 + Brs_qq <= m_GameTime And m_GameTime <= 4270 + Brs_qq Then
                 Dim mat As System.Drawing.Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix
@@ -1441,17 +1462,19 @@ Partial Public Class Form1
                 With Graphics.FromImage(CanvasWork)
                     .Transform = mat
                     .DrawImage(picComplete1_1.Image, New Rectangle(New Point((B270 - 548) / 2, (B480 - 548) / 2), New Size(548, 548)), New Rectangle(New Point(0, 0), New Size(548, 548)), GraphicsUnit.Pixel)
+                    .Dispose()
                 End With
             End If
             If 4271 + Brs_qq <= m_GameTime And m_GameTime <= 4310 + Brs_qq Then
-                Graphics.FromImage(CanvasWork).DrawImage(picComplete1_1.Image, New Rectangle(New Point((B270 - 548) / 2, (B480 - 548) / 2), New Size(548, 548)), New Rectangle(New Point(0, 0), New Size(548, 548)), GraphicsUnit.Pixel)
+                g.DrawImage(picComplete1_1.Image, New Rectangle(New Point((B270 - 548) / 2, (B480 - 548) / 2), New Size(548, 548)), New Rectangle(New Point(0, 0), New Size(548, 548)), GraphicsUnit.Pixel)
             End If
             If 4311 + Brs_qq <= m_GameTime And m_GameTime <= 4330 + Brs_qq Then
                 ' Shrinks 27.4 per frame while the corner moves in 13.7, keeping the square
                 ' centered. The last drawn frame, 8320, is 27.4 square.
-                Graphics.FromImage(CanvasWork).DrawImage(picComplete1_1.Image, New Rectangle(New Point((B270 - 548) / 2 + (548 / 40) * (m_GameTime - (4311 + Brs_qq)), (B480 - 548) / 2 + (548 / 40) * (m_GameTime - (4311 + Brs_qq))), New Size(548 - (548 / 20) * (m_GameTime - (4311 + Brs_qq)), 548 - (548 / 20) * (m_GameTime - (4311 + Brs_qq)))), New Rectangle(New Point(0, 0), New Size(548, 548)), GraphicsUnit.Pixel)
+                g.DrawImage(picComplete1_1.Image, New Rectangle(New Point((B270 - 548) / 2 + (548 / 40) * (m_GameTime - (4311 + Brs_qq)), (B480 - 548) / 2 + (548 / 40) * (m_GameTime - (4311 + Brs_qq))), New Size(548 - (548 / 20) * (m_GameTime - (4311 + Brs_qq)), 548 - (548 / 20) * (m_GameTime - (4311 + Brs_qq)))), New Rectangle(New Point(0, 0), New Size(548, 548)), GraphicsUnit.Pixel)
             End If
         End If
+        g.Dispose()
     End Sub
 
 #End Region
